@@ -1,0 +1,4 @@
+Public Class TeamInfo
+    Inherits System.Windows.Forms.Form
+
+End Class
