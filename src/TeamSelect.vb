@@ -152,7 +152,7 @@ Public Class TeamSelect
         Trace.WriteLine(TV.SelectedNode.Text)
         ' Refresh repaints PB_Dsp, and that paint is what updates TmpTiku and StartFlag for the
         ' newly selected node.
-        Me.Refresh()
+        GB1.Refresh()
     End Sub
 
     Private Sub GB1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GB1.Enter
