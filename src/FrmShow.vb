@@ -11,6 +11,9 @@ Module FrmShow
                 Case 4
                     FormTeam = New TeamSelect
                     FormTeam.Show()
+                Case 5
+                    FormItemShop = New ItemShop
+                    FormItemShop.Show()
                 Case 6
                     FormTournament = New TournamentDsp
                     FormTournament.Show()

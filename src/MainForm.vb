@@ -151,6 +151,8 @@ Public Class MainForm
             Sub_B06.Enabled = False
             Sub_B07.Enabled = False
 
+            FrmShow.Show_frm(5)
+            Me.Hide()
         Catch ex As Exception
             FrmShow.err_log("8")
         End Try
@@ -205,6 +207,7 @@ Public Class MainForm
                     FrmShow.Show_frm(12)
                     Exit Sub
                 Case "終　了"
+                    End_Event()
             End Select
 
         Catch ex As Exception

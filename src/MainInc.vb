@@ -379,6 +379,7 @@ Module MainInc
     Public FormResultDsp As ResultDsp
     Public FormSetTraning As SetTraning
     Public FormTraning As Traning
+    Public FormItemShop As ItemShop
     Public bParaData1() As Byte
     Public sParaData1() As String
 

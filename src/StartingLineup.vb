@@ -340,6 +340,7 @@ Public Class StartingLineup
     ''' </summary>
     Private Sub DataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick, DataGridView2.CellClick
         Me.Refresh()
+        PictureBox1.Refresh()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -369,7 +370,7 @@ Public Class StartingLineup
                 Case 9
                     DataGridView2.Item(2, x).Value = "右"
             End Select
-            List2_Idx(x).Dif = CInt(DataGridView1.Item(2, x).Value)
+            List2_Idx(x).Dif = CInt(DataGridView2.Item(0, x).Value)
         Next
         For y = 0 To 8
             DataGridView2.Rows.Add(New String() {"控", " ", ""})
@@ -424,6 +425,7 @@ Public Class StartingLineup
         List2_Idx(DataGridView2.CurrentCell.RowIndex).id = ListP_Idx(DataGridView1.CurrentCell.RowIndex)
         List2_Idx(DataGridView2.CurrentCell.RowIndex).name = CStr(DataGridView1.Item(1, DataGridView1.CurrentCell.RowIndex).Value)
         Me.Refresh()
+        PictureBox1.Refresh()
     End Sub
 
     ''' <summary>
@@ -444,6 +446,7 @@ Public Class StartingLineup
         Next
         Call Dif_Set()
         Me.Refresh()
+        PictureBox1.Refresh()
     End Sub
 
     ''' <summary>
@@ -554,6 +557,7 @@ Public Class StartingLineup
             tmpIdx = 0
         End If
         Call Dif_Set()
+        PictureBox1.Refresh()
     End Sub
 
     ''' <summary>

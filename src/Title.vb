@@ -181,7 +181,7 @@ Public NotInheritable Class Title
             For j = 0 To UBound(ReadData) Step 13
 
                 ReDim Preserve KnData(CN)
-                RData = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
+                RData = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
                 RData(0) = ReadData(j)
                 RData(2) = ReadData(j + 1)
                 RData(4) = ReadData(j + 2)

@@ -145,6 +145,7 @@ Public Class TournamentDsp
                 Next
 
                 SetData = KnData(CB.SelectedIndex).KnData3 - 1
+                SetData2 = KnData(CB.SelectedIndex).KnData1
 
                 For i As Integer = 0 To UBound(ScData)
                     If ScData(i).ScData1 = SysPara1 Then

@@ -1,5 +1,3 @@
-Imports System.Threading
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
@@ -35,8 +33,14 @@ Module Helpers
     ''' <summary>
     ''' Menu → NewGame → a district of the tree → a school name → 決定, as the user does it.
     ''' </summary>
-    Sub NewGame(ByVal region As Integer, ByVal district As Integer, ByVal school As String)
+    Sub NewGame(Optional ByVal region As Integer = 1, Optional ByVal district As Integer = 5, Optional ByVal school As String = "試験高")
         StartGame()
+        ' A run plays several games one after another: each starts as a new process would, with
+        ' an empty squad and lineup, and the menu back.
+        ReDim Player(60)
+        ReDim List2_Idx(18)
+        FormMain.Hide()
+        FormMenu.Show()
         FormMenu.Menu_btn1.PerformClick()
         Assert.True(PumpUntil(Function() FormTeam IsNot Nothing AndAlso FormTeam.Visible))
         FormTeam.TV.SelectedNode = FormTeam.TV.Nodes(region).Nodes(district)
@@ -45,5 +49,42 @@ Module Helpers
         FormTeam.Button1.PerformClick()
         Assert.True(PumpUntil(Function() FormMain.Visible))
     End Sub
+
+    ''' <summary>
+    ''' Clicks a control the way the mouse does, hidden or not.
+    ''' </summary>
+    Sub RaiseClick(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' Clicks 翌日へ until the schedule screen has reached the month and day.
+    ''' </summary>
+    Sub NextDayUntil(ByVal month As Integer, ByVal day As Integer)
+        While Not (SysCls.SetSystemDate.Month = month And SysCls.SetSystemDate.Day = day)
+            FormMain.MF_btn1.PerformClick()
+        End While
+    End Sub
+
+    ''' <summary>
+    ''' Runs action, answering with OK the message box it shows; returns the box's text, or Nothing
+    ''' when none showed.
+    ''' </summary>
+    Function AnswerMsgBox(ByVal action As Action) As String
+        Dim text As String = Nothing
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                               If box IsNot Nothing Then
+                                   t.Stop()
+                                   text = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                                   box.Close()
+                               End If
+                           End Sub
+        t.Start()
+        action()
+        t.Stop()
+        Return text
+    End Function
 
 End Module

@@ -1,0 +1,158 @@
+''' <summary>
+''' The jobs the schedule screen offers, each clicked through as the user does it.
+''' </summary>
+Public Class ScheduleTests
+
+    <Fact>
+    Sub NextDay_BringsFirstYearsOnApril7AndTheSportsTestOnThe15th()
+        NewGame()
+        FormMain.MF_btn1.PerformClick()
+        Assert.Equal("2008年04月02日", FormMain.SysDate.Text)
+        NextDayUntil(4, 7)
+        For i As Integer = 40 To 59
+            Assert.NotEqual(0, Player(i).NameID1)
+        Next
+        Dim before As Integer = UBound(Player(40).PlayStatsSave)
+        NextDayUntil(4, 15)
+        Assert.Equal(before + 1, UBound(Player(40).PlayStatsSave))
+        Assert.True(Player(40).PlayStatsSave(before).Stats1 > 0)
+    End Sub
+
+    <Fact>
+    Sub TeamInfo_ListsTheSquadByGradeAndGoesBack()
+        NewGame()
+        NextDayUntil(4, 7)
+        FormMain.MF_btn2.PerformClick()
+        FormMain.Sub_B01.PerformClick()
+        Assert.True(FormPInfo.Visible)
+        Assert.False(FormMain.Visible)
+        Assert.Equal(20, FormPInfo.DataGridView1.Rows.Count)
+        Assert.Equal("1", FormPInfo.DataGridView1.Item(0, 0).Value)
+        Assert.Equal(NameData1(Player(40).NameID1) & " " & NameData2(Player(40).NameID2), FormPInfo.DataGridView1.Item(1, 0).Value)
+        FormPInfo.ComboBox1.SelectedIndex = 2
+        Assert.Equal(0, FormPInfo.DataGridView1.Rows.Count)
+        FormPInfo.ComboBox1.SelectedIndex = 1
+        Assert.Equal(20, FormPInfo.DataGridView1.Rows.Count)
+        FormPInfo.btn_back.PerformClick()
+        Assert.True(FormMain.Visible)
+        Assert.True(FormPInfo.IsDisposed)
+    End Sub
+
+    <Fact>
+    Sub SchoolInfo_ShowsThePanelAndAClickHidesIt()
+        NewGame()
+        FormMain.MF_btn2.PerformClick()
+        FormMain.Sub_B02.PerformClick()
+        Assert.True(FormMain.ScDataDsp.Visible)
+        RaiseClick(FormMain.ScDataDsp)
+        Assert.False(FormMain.ScDataDsp.Visible)
+    End Sub
+
+    <Fact>
+    Sub BasicTraining_SwitchesTabsAndGoesBack()
+        NewGame()
+        FormMain.MF_btn3.PerformClick()
+        FormMain.Sub_B01.PerformClick()
+        Assert.True(FormSetTraning.Visible)
+        FormSetTraning.BT3.PerformClick()
+        Assert.Equal(Color.LightBlue, FormSetTraning.BT3.BackColor)
+        Assert.Equal(Color.White, FormSetTraning.BT1.BackColor)
+        FormSetTraning.Set1.PerformClick()
+        Assert.Equal(Color.LightBlue, FormSetTraning.BT1.BackColor)
+        Assert.Equal(Color.White, FormSetTraning.BT3.BackColor)
+        FormSetTraning.btn_back.PerformClick()
+        Assert.True(FormMain.Visible)
+        Assert.True(FormSetTraning.IsDisposed)
+    End Sub
+
+    <Fact>
+    Sub PlayerTraining_ListsTheSquadAndGoesBack()
+        NewGame()
+        NextDayUntil(4, 7)
+        FormMain.MF_btn3.PerformClick()
+        FormMain.Sub_B02.PerformClick()
+        Assert.True(FormTraning.Visible)
+        Dim rows As Integer = Player.Take(60).Count(Function(p) p.NameID1 <> 0)
+        Assert.Equal(rows, FormTraning.DataGridView1.Rows.Count)
+        Assert.Equal("1", FormTraning.DataGridView1.Item(0, rows - 1).Value)
+        FormTraning.btn_back.PerformClick()
+        Assert.True(FormMain.Visible)
+        Assert.True(FormTraning.IsDisposed)
+    End Sub
+
+    <Fact>
+    Sub StartingLineup_FillsSwapsAndGoesBack()
+        NewGame()
+        NextDayUntil(4, 7)
+        FormMain.MF_btn3.PerformClick()
+        FormMain.Sub_B03.PerformClick()
+        Dim f As StartingLineup = FormStartingLineup
+        Assert.True(f.Visible)
+        Dim name As Func(Of Integer, String) = Function(row) CStr(f.DataGridView1.Item(1, row).Value)
+
+        ' 自動: the first eighteen of the list fill the order and the bench.
+        f.Button4.PerformClick()
+        For x As Integer = 0 To 17
+            Assert.Equal(name(x), List2_Idx(x).name)
+        Next
+
+        ' 入れ替え: a player from the list into slot 1, then one already in the order swaps places.
+        f.DataGridView1.CurrentCell = f.DataGridView1.Item(1, 19)
+        f.DataGridView2.CurrentCell = f.DataGridView2.Item(1, 0)
+        f.Button3.PerformClick()
+        Assert.Equal(name(19), List2_Idx(0).name)
+        f.DataGridView1.CurrentCell = f.DataGridView1.Item(1, 1)
+        f.Button3.PerformClick()
+        Assert.Equal(name(1), List2_Idx(0).name)
+        Assert.Equal(name(19), List2_Idx(1).name)
+        Assert.Equal(name(19), f.DataGridView2.Item(1, 1).Value)
+
+        ' Two clicks on 守備 swap the positions: 投 and 遊.
+        f.DataGridView2.CurrentCell = f.DataGridView2.Item(2, 0)
+        RaiseClick(f.DataGridView2)
+        f.DataGridView2.CurrentCell = f.DataGridView2.Item(2, 5)
+        RaiseClick(f.DataGridView2)
+        Assert.Equal(6, List2_Idx(0).Dif)
+        Assert.Equal(1, List2_Idx(5).Dif)
+        Assert.Equal("遊", f.DataGridView2.Item(2, 0).Value)
+
+        ' スタメン lays out the order anew with 投捕一… ; 控え leaves nine bench rows.
+        RaiseClick(f.Button1)
+        Assert.Equal(18, f.DataGridView2.Rows.Count)
+        Assert.Equal(1, List2_Idx(0).Dif)
+        Assert.Equal(6, List2_Idx(5).Dif)
+        RaiseClick(f.Button2)
+        Assert.Equal(9, f.DataGridView2.Rows.Count)
+        Assert.Equal("控", f.DataGridView2.Item(0, 0).Value)
+
+        f.btn_back.PerformClick()
+        Assert.True(FormMain.Visible)
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Sub June25_RefusesTheNextDayUntilTheNineAreSet()
+        NewGame()
+        NextDayUntil(6, 25)
+        Assert.Equal("スタメンを設定してください。", AnswerMsgBox(Sub() FormMain.MF_btn1.PerformClick()))
+        Assert.Equal(25, SysCls.SetSystemDate.Day)
+        For x As Integer = 0 To 8
+            List2_Idx(x).name = "選手" & x
+        Next
+        FormMain.MF_btn1.PerformClick()
+        Assert.Equal(26, SysCls.SetSystemDate.Day)
+    End Sub
+
+    <Fact>
+    Sub ItemShop_OpensFromThePurchaseButtonAndGoesBack()
+        NewGame()
+        FormMain.MF_btn5.PerformClick()
+        Assert.True(FormItemShop.Visible)
+        Assert.Equal("備品購入画面", FormItemShop.Text)
+        Assert.False(FormMain.Visible)
+        FormItemShop.btn_back.PerformClick()
+        Assert.True(FormMain.Visible)
+        Assert.True(FormItemShop.IsDisposed)
+    End Sub
+
+End Class
