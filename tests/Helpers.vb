@@ -36,17 +36,18 @@ Module Helpers
     Sub NewGame(Optional ByVal region As Integer = 1, Optional ByVal district As Integer = 5, Optional ByVal school As String = "試験高")
         StartGame()
         ' A run plays several games one after another: each starts as a new process would, with
-        ' an empty squad and lineup, and the menu back.
+        ' an empty squad and lineup, a new schedule screen and the menu back.
         ReDim Player(60)
         ReDim List2_Idx(18)
-        FormMain.Hide()
+        FormMain.Dispose()
+        FormMain = New MainForm
         FormMenu.Show()
         FormMenu.Menu_btn1.PerformClick()
         Assert.True(PumpUntil(Function() FormTeam IsNot Nothing AndAlso FormTeam.Visible))
         FormTeam.TV.SelectedNode = FormTeam.TV.Nodes(region).Nodes(district)
         FormTeam.TB1.Text = school
         PumpUntil(Function() False, 1)
-        FormTeam.Button1.PerformClick()
+        Assert.Null(AnswerMsgBox(Sub() FormTeam.Button1.PerformClick()))
         Assert.True(PumpUntil(Function() FormMain.Visible))
     End Sub
 
