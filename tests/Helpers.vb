@@ -59,12 +59,31 @@ Module Helpers
     End Sub
 
     ''' <summary>
-    ''' Clicks 翌日へ until the schedule screen has reached the month and day.
+    ''' Clicks 翌日へ until the schedule screen has reached the month and day. On a day the user's
+    ''' school plays, its game screen opens and メイン画面へ goes back; returns how many opened.
     ''' </summary>
-    Sub NextDayUntil(ByVal month As Integer, ByVal day As Integer)
+    Function NextDayUntil(ByVal month As Integer, ByVal day As Integer) As Integer
+        Dim games As Integer = 0
         While Not (SysCls.SetSystemDate.Month = month And SysCls.SetSystemDate.Day = day)
             FormMain.MF_btn1.PerformClick()
+            If FormSubGame IsNot Nothing AndAlso FormSubGame.Visible Then
+                games += 1
+                RaiseClick(FormSubGame.btnEnd)
+            End If
         End While
+        Return games
+    End Function
+
+    ''' <summary>
+    ''' A new game whose lineup 自動 fills once the first-years have joined on April 7.
+    ''' </summary>
+    Sub NewGameWithLineup()
+        NewGame()
+        NextDayUntil(4, 7)
+        FormMain.MF_btn3.PerformClick()
+        FormMain.Sub_B03.PerformClick()
+        FormStartingLineup.Button4.PerformClick()
+        FormStartingLineup.btn_back.PerformClick()
     End Sub
 
     ''' <summary>
@@ -86,6 +105,27 @@ Module Helpers
         action()
         t.Stop()
         Return text
+    End Function
+
+    ''' <summary>
+    ''' Runs action and returns why the open forms were asked to close: the application's exit asks
+    ''' every open form, the test refuses, and the run goes on.
+    ''' </summary>
+    Function CloseReasonOf(ByVal action As Action) As CloseReason
+        Dim reason As CloseReason = CloseReason.None
+        Dim refuse As FormClosingEventHandler = Sub(s, e)
+                                                    reason = e.CloseReason
+                                                    e.Cancel = True
+                                                End Sub
+        Dim forms As Form() = Application.OpenForms.Cast(Of Form)().ToArray()
+        For Each f As Form In forms
+            AddHandler f.FormClosing, refuse
+        Next
+        action()
+        For Each f As Form In forms
+            RemoveHandler f.FormClosing, refuse
+        Next
+        Return reason
     End Function
 
 End Module

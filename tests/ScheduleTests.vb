@@ -162,21 +162,7 @@ Public Class ScheduleTests
         FormMain.MF_btn2.PerformClick()
         FormMain.MF_btn8.PerformClick()
         Assert.Equal("終　了", FormMain.Sub_B07.Text)
-        ' The application's exit asks every open form to close; the test refuses, so the run goes on.
-        Dim reason As CloseReason = CloseReason.None
-        Dim refuse As FormClosingEventHandler = Sub(s, e)
-                                                    reason = e.CloseReason
-                                                    e.Cancel = True
-                                                End Sub
-        Dim forms As Form() = Application.OpenForms.Cast(Of Form)().ToArray()
-        For Each f As Form In forms
-            AddHandler f.FormClosing, refuse
-        Next
-        FormMain.Sub_B07.PerformClick()
-        For Each f As Form In forms
-            RemoveHandler f.FormClosing, refuse
-        Next
-        Assert.Equal(CloseReason.ApplicationExitCall, reason)
+        Assert.Equal(CloseReason.ApplicationExitCall, CloseReasonOf(Sub() FormMain.Sub_B07.PerformClick()))
     End Sub
 
 End Class
