@@ -52,6 +52,15 @@ Module Helpers
     End Sub
 
     ''' <summary>
+    ''' Clicks a screen's way back: the schedule screen shows and the screen is gone.
+    ''' </summary>
+    Sub AssertBackToSchedule(ByVal screen As Form, ByVal back As Button)
+        back.PerformClick()
+        Assert.True(FormMain.Visible)
+        Assert.True(screen.IsDisposed)
+    End Sub
+
+    ''' <summary>
     ''' Clicks a control the way the mouse does, hidden or not.
     ''' </summary>
     Sub RaiseClick(ByVal c As Control)

@@ -33,9 +33,7 @@ Public Class ScheduleTests
         Assert.Equal(0, FormPInfo.DataGridView1.Rows.Count)
         FormPInfo.ComboBox1.SelectedIndex = 1
         Assert.Equal(20, FormPInfo.DataGridView1.Rows.Count)
-        FormPInfo.btn_back.PerformClick()
-        Assert.True(FormMain.Visible)
-        Assert.True(FormPInfo.IsDisposed)
+        AssertBackToSchedule(FormPInfo, FormPInfo.btn_back)
     End Sub
 
     <Fact>
@@ -60,9 +58,7 @@ Public Class ScheduleTests
         FormSetTraning.Set1.PerformClick()
         Assert.Equal(Color.LightBlue, FormSetTraning.BT1.BackColor)
         Assert.Equal(Color.White, FormSetTraning.BT3.BackColor)
-        FormSetTraning.btn_back.PerformClick()
-        Assert.True(FormMain.Visible)
-        Assert.True(FormSetTraning.IsDisposed)
+        AssertBackToSchedule(FormSetTraning, FormSetTraning.btn_back)
     End Sub
 
     <Fact>
@@ -75,9 +71,7 @@ Public Class ScheduleTests
         Dim rows As Integer = Player.Take(60).Count(Function(p) p.NameID1 <> 0)
         Assert.Equal(rows, FormTraning.DataGridView1.Rows.Count)
         Assert.Equal("1", FormTraning.DataGridView1.Item(0, rows - 1).Value)
-        FormTraning.btn_back.PerformClick()
-        Assert.True(FormMain.Visible)
-        Assert.True(FormTraning.IsDisposed)
+        AssertBackToSchedule(FormTraning, FormTraning.btn_back)
     End Sub
 
     <Fact>
@@ -125,9 +119,7 @@ Public Class ScheduleTests
         Assert.Equal(9, f.DataGridView2.Rows.Count)
         Assert.Equal("控", f.DataGridView2.Item(0, 0).Value)
 
-        f.btn_back.PerformClick()
-        Assert.True(FormMain.Visible)
-        Assert.True(f.IsDisposed)
+        AssertBackToSchedule(f, f.btn_back)
     End Sub
 
     <Fact>
@@ -150,9 +142,7 @@ Public Class ScheduleTests
         Assert.True(FormItemShop.Visible)
         Assert.Equal("備品購入画面", FormItemShop.Text)
         Assert.False(FormMain.Visible)
-        FormItemShop.btn_back.PerformClick()
-        Assert.True(FormMain.Visible)
-        Assert.True(FormItemShop.IsDisposed)
+        AssertBackToSchedule(FormItemShop, FormItemShop.btn_back)
     End Sub
 
     <Fact>

@@ -22,9 +22,7 @@ Public Class SummerTests
         f.Button1.PerformClick()
         Assert.Equal(KnData(0).KnData3, ToScData.Length)
         Assert.True(ToScData.All(Function(sc) sc.ScData1 = KnData(0).KnData1))
-        f.Button2.PerformClick()
-        Assert.True(FormMain.Visible)
-        Assert.True(f.IsDisposed)
+        AssertBackToSchedule(f, f.Button2)
     End Sub
 
     <Fact>
@@ -49,9 +47,7 @@ Public Class SummerTests
         Assert.Equal(schools(result(24)), f.DataGridView1.Item(1, 0).Value)
         Assert.Equal(result(26) & " - " & result(27), f.DataGridView1.Item(2, 0).Value)
         Assert.Equal(schools(result(25)), f.DataGridView1.Item(3, 0).Value)
-        f.btn_back.PerformClick()
-        Assert.True(FormMain.Visible)
-        Assert.True(f.IsDisposed)
+        AssertBackToSchedule(f, f.btn_back)
     End Sub
 
     <Fact>
