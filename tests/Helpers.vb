@@ -44,6 +44,8 @@ Module Helpers
         FormMenu.Show()
         FormMenu.Menu_btn1.PerformClick()
         Assert.True(PumpUntil(Function() FormTeam IsNot Nothing AndAlso FormTeam.Visible))
+        ' The screen is drawn before the user picks a district.
+        PumpUntil(Function() False, 1)
         FormTeam.TV.SelectedNode = FormTeam.TV.Nodes(region).Nodes(district)
         FormTeam.TB1.Text = school
         PumpUntil(Function() False, 1)
