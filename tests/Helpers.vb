@@ -31,9 +31,9 @@ Module Helpers
     End Sub
 
     ''' <summary>
-    ''' Menu → NewGame → a district of the tree → a school name → 決定, as the user does it.
+    ''' Menu → NewGame → 関東 → 東東京 → 試験高 → 決定, as the user does it.
     ''' </summary>
-    Sub NewGame(Optional ByVal region As Integer = 1, Optional ByVal district As Integer = 5, Optional ByVal school As String = "試験高")
+    Sub NewGame()
         StartGame()
         ' A run plays several games one after another: each starts as a new process would, with
         ' an empty squad and lineup, a new schedule screen and the menu back.
@@ -46,8 +46,8 @@ Module Helpers
         Assert.True(PumpUntil(Function() FormTeam IsNot Nothing AndAlso FormTeam.Visible))
         ' The screen is drawn before the user picks a district.
         PumpUntil(Function() False, 1)
-        FormTeam.TV.SelectedNode = FormTeam.TV.Nodes(region).Nodes(district)
-        FormTeam.TB1.Text = school
+        FormTeam.TV.SelectedNode = FormTeam.TV.Nodes(1).Nodes(5)
+        FormTeam.TB1.Text = "試験高"
         PumpUntil(Function() False, 1)
         Assert.Null(AnswerMsgBox(Sub() FormTeam.Button1.PerformClick()))
         Assert.True(PumpUntil(Function() FormMain.Visible))

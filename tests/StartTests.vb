@@ -18,7 +18,7 @@ Public Class StartTests
     Sub NewGame_CreatesTheSchoolAndOpensTheSchedule()
         StartGame()
         Dim before As Integer = KnData(13).KnData3
-        NewGame(1, 5, "試験高")
+        NewGame()
         Assert.True(File.Exists(DirName & "\2006"))
         Assert.True(File.Exists(DirName & "\2007"))
         Assert.True(File.Exists(DirName & "\SCKN"))
