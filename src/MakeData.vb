@@ -557,6 +557,7 @@ Module MakeData
                                 ShortGame.PData.SScore = GData.SScore
                                 ShortGame.PData.SHit = GData.SHit
                                 ShortGame.PData.SErr = GData.SErr
+                                ShortGame.PData.Title = SubGame_Title
                                 MainGameLog = GameLog
                                 MyGameFlag = 1
                                 If tmpTeamID1(Loop2) = UserTeamID Then
@@ -662,10 +663,17 @@ Module MakeData
 
     End Function
 
+    Private Exiting As Boolean
+
     Public Sub End_Event()
+        ' Mono's Application.Exit raises FormClosing on every open form, and most screens call
+        ' End_Event from that handler: a call made while the exit is under way returns at once.
+        If Exiting Then Exit Sub
+        Exiting = True
         ' Application.Exit returns to its caller, so code after an End_Event call keeps running
         ' until control gets back to the message loop.
         Application.[Exit]()
+        Exiting = False
     End Sub
     Public Sub MakeKousien(ByVal iDay As Integer)
         '高校野球の自動戦

@@ -36,6 +36,7 @@ Module ShortGame
         Dim SScore() As Integer    '後攻の得点(トータル)
         Dim SHit As Integer        '後攻のヒット(トータル)
         Dim SErr As Integer        '後攻のエラー(トータル)
+        Dim Title As String        '回戦名
     End Structure
 
     Public PData As PlayerGameData = Nothing   'プレイヤー情報

@@ -93,7 +93,7 @@ Public Class SubGame
 
         ' Only the first two lines are filled, so appended messages start at slot 2.
         DspMes(0) = "全国高校野球選手権予選　" & KnData(ii).KnName & "大会"
-        DspMes(1) = (PData.FName.Trim & " 対 " & PData.SName.Trim & "  " & SubGame_Title & "の模様をお送りいたします。")
+        DspMes(1) = (PData.FName.Trim & " 対 " & PData.SName.Trim & "  " & PData.Title & "の模様をお送りいたします。")
         DspMes(2) = ""
         DspMes(3) = ""
         DspMes(4) = ""
@@ -1547,7 +1547,9 @@ Public Class SubGame
                         ' The worker stops at its next DoEndFlag check.
                         Exit Sub
 
-                    ElseIf (UBound(PData.SScore) - 1) = SubGame_idx AndAlso MainGameLog(game_idx).omoteura = 0 Then
+                    ElseIf (UBound(PData.SScore) - 1) = SubGame_idx AndAlso PData.SScore(SubGame_idx + 1) <> -1 AndAlso MainGameLog(game_idx).omoteura = 0 Then
+                        ' The last bottom half played ends the game. When the next inning's
+                        ' bottom half is marked -1, its top half is still to come.
                         ReDim Preserve SubGame_DataS.Score(SubGame_idx + 1)
                         SubGame_DataS.Score(SubGame_idx) = PData.SScore(SubGame_idx)
                         SubGame_DataS.Score(0) += SubGame_DataS.Score(SubGame_idx)

@@ -132,8 +132,8 @@ Public Class TournamentDsp
                     ' SelectedIndex stays -1 and SetData below throws, which is logged as "24".
                     If KnData(i).KnData1 = SysPara1 Then
                         CB.SelectedIndex = i
-                        ' KnData3 elements, one per school; the copy fills all but the last.
-                        ReDim Tournamentidx(KnData(i).KnData3 - 1)
+                        ' KnData3 + 1 elements, so the copy below fills one per school.
+                        ReDim Tournamentidx(KnData(i).KnData3)
                         Array.Copy(SummerGameMake, 300 * KnData(i).KnData1, Tournamentidx, 0, UBound(Tournamentidx))
 
                         ' Sized to KnData3; the fill loop below assumes ScData holds no more than

@@ -24,6 +24,8 @@ Module Helpers
     ''' </summary>
     Sub StartGame()
         If FormMenu.Visible Then Return
+        ' A game ended by the exit has closed the menu; a new process makes a new one.
+        If FormMenu.IsDisposed Then FormMenu = New Menu
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Dim t As New Title
         t.Show()
@@ -72,13 +74,15 @@ Module Helpers
     ''' <summary>
     ''' Clicks 翌日へ until the schedule screen has reached the month and day. On a day the user's
     ''' school plays, its game screen opens and メイン画面へ goes back; returns how many opened.
+    ''' Each game screen's announcement is added to announced.
     ''' </summary>
-    Function NextDayUntil(ByVal month As Integer, ByVal day As Integer) As Integer
+    Function NextDayUntil(ByVal month As Integer, ByVal day As Integer, Optional ByVal announced As List(Of String) = Nothing) As Integer
         Dim games As Integer = 0
         While Not (SysCls.SetSystemDate.Month = month And SysCls.SetSystemDate.Day = day)
             FormMain.MF_btn1.PerformClick()
             If FormSubGame IsNot Nothing AndAlso FormSubGame.Visible Then
                 games += 1
+                announced?.Add(CType(GetType(SubGame).GetField("DspMes", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(FormSubGame), String())(1))
                 RaiseClick(FormSubGame.btnEnd)
             End If
         End While
@@ -119,24 +123,28 @@ Module Helpers
     End Function
 
     ''' <summary>
-    ''' Runs action and returns why the open forms were asked to close: the application's exit asks
-    ''' every open form, the test refuses, and the run goes on.
+    ''' Runs action, which ends the game: the application's exit must ask every open form, each
+    ''' running its own FormClosing handler first, and write nothing to error.log. Only the last
+    ''' form refuses, so the test run goes on; the forms before it are closed.
     ''' </summary>
-    Function CloseReasonOf(ByVal action As Action) As CloseReason
-        Dim reason As CloseReason = CloseReason.None
-        Dim refuse As FormClosingEventHandler = Sub(s, e)
-                                                    reason = e.CloseReason
-                                                    e.Cancel = True
-                                                End Sub
+    Sub AssertExitReachesEveryForm(ByVal action As Action)
+        Dim log As String = AppDomain.CurrentDomain.BaseDirectory & "error.log"
+        Dim logged As Integer = If(File.Exists(log), File.ReadAllLines(log).Length, 0)
         Dim forms As Form() = Application.OpenForms.Cast(Of Form)().ToArray()
+        Dim reached As New List(Of Form)
+        Dim refuseLast As FormClosingEventHandler = Sub(s, e)
+                                                        If e.CloseReason = CloseReason.ApplicationExitCall Then reached.Add(s)
+                                                        e.Cancel = s Is forms.Last()
+                                                    End Sub
         For Each f As Form In forms
-            AddHandler f.FormClosing, refuse
+            AddHandler f.FormClosing, refuseLast
         Next
         action()
         For Each f As Form In forms
-            RemoveHandler f.FormClosing, refuse
+            RemoveHandler f.FormClosing, refuseLast
         Next
-        Return reason
-    End Function
+        Assert.Equal(forms, reached)
+        Assert.Equal(logged, If(File.Exists(log), File.ReadAllLines(log).Length, 0))
+    End Sub
 
 End Module

@@ -152,7 +152,7 @@ Public Class ScheduleTests
         FormMain.MF_btn2.PerformClick()
         FormMain.MF_btn8.PerformClick()
         Assert.Equal("終　了", FormMain.Sub_B07.Text)
-        Assert.Equal(CloseReason.ApplicationExitCall, CloseReasonOf(Sub() FormMain.Sub_B07.PerformClick()))
+        AssertExitReachesEveryForm(Sub() FormMain.Sub_B07.PerformClick())
     End Sub
 
 End Class

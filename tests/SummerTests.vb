@@ -18,6 +18,10 @@ Public Class SummerTests
         Assert.Contains("東東京", f.CB.Text)
         ' The bracket's title is looked up by SetData2.
         Assert.Equal(CInt(SysPara1), GetType(TournamentDsp).GetField("SetData2", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+        ' The bracket that opens holds each school of the district once.
+        Dim n As Integer = KnData(13).KnData3
+        Dim slots As Byte() = GetType(TournamentDsp).GetField("Tournamentidx", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+        Assert.Equal(Enumerable.Range(0, n), slots.Take(n).Select(Function(b) CInt(b)).OrderBy(Function(b) b))
         f.CB.SelectedIndex = 0
         f.Button1.PerformClick()
         Assert.Equal(KnData(0).KnData3, ToScData.Length)
@@ -28,7 +32,12 @@ Public Class SummerTests
     <Fact>
     Sub DistrictRounds_PlayTheUsersGamesListTheResultsAndCrownOneChampion()
         NewGameWithLineup()
-        Assert.True(NextDayUntil(7, 30) >= 1)
+        Dim announced As New List(Of String)
+        Assert.True(NextDayUntil(7, 30, announced) >= 1)
+        ' The first game screen announces the round recorded for the user's first game.
+        Dim mine As Byte() = GameResult(SysPara1).Result
+        Dim first As Integer = Enumerable.Range(1, mine(0)).First(Function(k) mine(15 * k + 9) = UserTeamID Or mine(15 * k + 10) = UserTeamID)
+        Assert.Contains("  " & mine(15 * first + 7) & "回戦の模様", announced(0))
         For Each kn In KnData
             Dim g As Integer = kn.KnData1
             Dim rounds As Byte() = SummerGameData.Skip(300 * g).Take(kn.KnData3).ToArray()
@@ -48,6 +57,37 @@ Public Class SummerTests
         Assert.Equal(result(26) & " - " & result(27), f.DataGridView1.Item(2, 0).Value)
         Assert.Equal(schools(result(25)), f.DataGridView1.Item(3, 0).Value)
         AssertBackToSchedule(f, f.btn_back)
+    End Sub
+
+    <Fact>
+    Sub Replay_PlaysTheTopOfTheNinthWhenTheHomeTeamLeadsAndEndsWithTheStoredScore()
+        NewGame()
+        ' A stored game that ends after the top of the 9th: its bottom half is marked -1.
+        PData.FName = "先攻高"
+        PData.SName = "後攻高"
+        PData.FScore = New Integer() {3, 0, 1, 0, 0, 0, 0, 1, 0, 1}
+        PData.SScore = New Integer() {11, 2, 0, 3, 0, 4, 0, 0, 2, -1}
+        ' Entry 0 is not replayed; then one entry for each third out, top and bottom in turn.
+        ReDim MainGameLog(17)
+        For k As Integer = 1 To 17
+            MainGameLog(k).Ocount = 3
+            MainGameLog(k).omoteura = k Mod 2
+        Next
+        FrmShow.Show_frm(7)
+        Dim f As SubGame = FormSubGame
+        Dim field As Func(Of String, FieldInfo) = Function(name) GetType(SubGame).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+        ' 開始 starts at the first inning and the first replayed entry; each third out is an out
+        ' play (id 0, no play-by-play) until the replay ends.
+        SubGame_GameFlag = 0
+        SubGame_idx = 1
+        field("game_idx").SetValue(f, 1)
+        While field("DoEndFlag").GetValue(f) = 0 AndAlso field("game_idx").GetValue(f) <= 17
+            f.Select_MesSet(0)
+        End While
+        Assert.Equal(17, CInt(field("game_idx").GetValue(f)))
+        Assert.Equal(PData.FScore(0), SubGame_DataF.Score(0))
+        Assert.Equal(PData.SScore(0), SubGame_DataS.Score(0))
+        f.Dispose()
     End Sub
 
     <Fact>
@@ -79,7 +119,7 @@ Public Class SummerTests
         NewGameWithLineup()
         NextDayUntil(8, 31)
         Dim text As String = Nothing
-        Assert.Equal(CloseReason.ApplicationExitCall, CloseReasonOf(Sub() text = AnswerMsgBox(Sub() FormMain.MF_btn1.PerformClick())))
+        AssertExitReachesEveryForm(Sub() text = AnswerMsgBox(Sub() FormMain.MF_btn1.PerformClick()))
         Assert.Equal("サンプル版はここまで！", text)
     End Sub
 
