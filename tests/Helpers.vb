@@ -50,6 +50,9 @@ Module Helpers
         PumpUntil(Function() False, 1)
         FormTeam.TV.SelectedNode = FormTeam.TV.Nodes(1).Nodes(5)
         FormTeam.TB1.Text = "試験高"
+        ' Every player is drawn from the game's one Random, and a surname key of 0 marks an empty
+        ' slot: a fixed seed gives each run the same squad, with no such player among it.
+        generator = New Random(1)
         PumpUntil(Function() False, 1)
         Assert.Null(AnswerMsgBox(Sub() FormTeam.Button1.PerformClick()))
         Assert.True(PumpUntil(Function() FormMain.Visible))
