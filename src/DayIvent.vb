@@ -35,7 +35,9 @@ Module DayIvent
                         Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats8 = (Int((Int(Player(num1).Bdata.kouda) + Int(Player(num1).Bdata.senkyu)) / 2))
                         Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats9 = (Int((Int(Player(num1).Bdata.banto) + Int(Player(num1).Bdata.senkyu) + Int(Player(num1).Bdata.gida)) / 3))
                         Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats10 = (5.5 + Int(Player(num1).Bdata.souryoku) * 0.03) * 100
-                        Dim num2 As New Random
+                        ' The game's one Random: clock-seeded ones made in this loop would repeat
+                        ' one sequence for every player.
+                        Dim num2 As Random = generator
                         ' Next(0, 10) returns 0 to 9, so each stat is multiplied by 1.000 to
                         ' 1.009. Example: 700 becomes at most 706.3.
                         Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats1 = Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats1 * (1 + (num2.Next(0, 10) / 1000))
@@ -197,7 +199,9 @@ Module DayIvent
             btn_enabled(True)
             FormMain.MF_btn1.Focus()
         Catch ex As Exception
-
+            ' A failed event is logged and the buttons come back, so the player can go on.
+            FrmShow.err_log("38")
+            btn_enabled(True)
         End Try
     End Sub
     ''' <summary>

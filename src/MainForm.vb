@@ -329,10 +329,10 @@ Public Class MainForm
         FormMain.IvePn.Top = 80
         FormMain.IvePn.Left = 50
         For ida = 0 To 25
-            ' Each step takes ida * 28 and ida * 16 off the current size, so the cuts grow.
-            ' DoEvents lets the panel repaint between the 5 ms pauses.
-            FormMain.IvePn.Width = FormMain.IvePn.Width - (ida * 28)
-            FormMain.IvePn.Height = FormMain.IvePn.Height - (ida * 16)
+            ' The panel grows by 28 x 16 a step, from nothing to 700 x 400. DoEvents lets it
+            ' repaint between the 5 ms pauses.
+            FormMain.IvePn.Width = ida * 28
+            FormMain.IvePn.Height = ida * 16
             System.Threading.Thread.Sleep(5)
             Application.DoEvents()
         Next
@@ -370,6 +370,10 @@ Public Class MainForm
         e.Graphics.DrawString("マネージャー　： " & ManeName(0) & "( 1年 )", mFont3, Brushes.White, 20, 220)
 
         e.Graphics.DrawString("○ 設　備 ○", mFont2, Brushes.White, 20, 240)
+        mFont.Dispose()
+        mFont2.Dispose()
+        mFont3.Dispose()
+        mFont8.Dispose()
 
     End Sub
 
@@ -524,8 +528,8 @@ Public Class MainForm
             FormMain.IvePn.Top = 80
             FormMain.IvePn.Left = 50
             For ida = 0 To 25
-                FormMain.IvePn.Width = FormMain.IvePn.Width - (ida * 28)
-                FormMain.IvePn.Height = FormMain.IvePn.Height - (ida * 16)
+                FormMain.IvePn.Width = ida * 28
+                FormMain.IvePn.Height = ida * 16
                 System.Threading.Thread.Sleep(5)
                 Application.DoEvents()
 
@@ -553,7 +557,7 @@ Public Class MainForm
 
         Dim mFont As New System.Drawing.Font("MS UI Gothic", 10)
 
-        If Ivent_idx = 0 Then Exit Sub
+        If Ivent_idx = 0 Then mFont.Dispose() : Exit Sub
 
         ' Panel3 shows the even-indexed messages, each for two clicks: index 1 and 2 both draw
         ' drawString(0), and 3 and 4 both draw drawString(2).
@@ -565,23 +569,25 @@ Public Class MainForm
             Case Else
                 e.Graphics.DrawString(drawString(Ivent_idx - 2), mFont, Brushes.Blue, 0, 0)
         End Select
+        mFont.Dispose()
     End Sub
 
     Private Sub Panel4_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel4.Paint
         Dim mFont As New System.Drawing.Font("MS UI Gothic", 10)
 
-        If Ivent_idx = 0 Then Exit Sub
+        If Ivent_idx = 0 Then mFont.Dispose() : Exit Sub
 
         ' Panel4 shows the odd-indexed messages one click behind Panel3: index 2 and 3 draw
         ' drawString(1), and 4 draws drawString(3).
         Select Case Ivent_idx
             Case 0, 1
 
-            Case 3, 5, 7, 11, 13, 15
+            Case 3, 5, 7, 9, 11, 13, 15
                 e.Graphics.DrawString(drawString(Ivent_idx - 2), mFont, Brushes.Blue, 0, 0)
             Case Else
                 e.Graphics.DrawString(drawString(Ivent_idx - 1), mFont, Brushes.Blue, 0, 0)
         End Select
+        mFont.Dispose()
     End Sub
 
     Private Sub Panel5_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel5.Paint
@@ -611,7 +617,7 @@ Public Class MainForm
         For idx = 0 To 5
 
             ' Rows past the end of Schedule get a placeholder date and a blank name.
-            If UBound(Schedule) <= idx Or UBound(Schedule) < i1 + idx Then
+            If UBound(Schedule) < idx Or UBound(Schedule) < i1 + idx Then
                 StartDate = "--月--日"
                 EndDate = ""
             Else

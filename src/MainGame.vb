@@ -24,13 +24,13 @@ Public Class MainGame
         Next i
     End Sub
     ''' <summary>
-    ''' InStr matches substrings and the loop does not stop early, so the last school whose name
-    ''' contains the text wins. If none matches, ScDataIdx keeps its previous value.
+    ''' The school whose whole name equals the text is chosen. Empty text, as when the list is
+    ''' cleared, matches the blank record 0, which counts as no school chosen.
     ''' </summary>
     Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
         Dim i As Integer
         For i = 0 To UBound(ScData)
-            If (InStr(ScData(i).ScName.Trim, ComboBox2.Text.Trim)) Then
+            If ScData(i).ScName.Trim = ComboBox2.Text.Trim Then
                 ScDataIdx = i
             End If
         Next
@@ -73,6 +73,8 @@ Public Class MainGame
             e.Graphics.DrawString("監：" & ScData(ScDataIdx).KnName, myFont2, Brushes.Black, 175, 70)
             e.Graphics.DrawString("Ｍ：" & ScData(ScDataIdx).MnName1, myFont2, Brushes.Black, 175, 90)
         End If
+        myFont.Dispose()
+        myFont2.Dispose()
     End Sub
 
 
@@ -242,6 +244,8 @@ Public Class MainGame
 
         ' Without this guard, DV1.CurrentCell would be read while DV1 has no rows.
         If MaxPlayer = 0 Then                                                                       '選手がいない場合表示しない
+            myFont.Dispose()
+            myFont2.Dispose()
             Exit Sub
         End If
 
@@ -357,7 +361,8 @@ Public Class MainGame
                 Continue For
             End If
         Next
-
+        myFont.Dispose()
+        myFont2.Dispose()
     End Sub
 
     ''' <summary>
@@ -429,6 +434,8 @@ Public Class MainGame
             Next
 
         End If
+        myFont.Dispose()
+        myFont2.Dispose()
     End Sub
 
     Private Sub DV1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DV1.KeyUp

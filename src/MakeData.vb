@@ -368,13 +368,13 @@ Module MakeData
             '上がったチームリスト
             Array.Copy(SummerGameData, (300 * (GroupID - 0)), StuTeamData, 0, teamnum)
             If GameSta = 1 Then
-                For Loop3 = 0 To teamnum Step 1
+                For Loop3 = 0 To teamnum - 1 Step 1
                     SummerGameData(300 * (GroupID - 0) + Loop3) = GameSta
                 Next Loop3
             End If
             ' CntAdd ends as 1 plus the number of slots at round GameSta. CntAdd - 1 is the count
             ' that names the quarterfinal, semifinal and final.
-            For Loop3 = 0 To teamnum Step 1
+            For Loop3 = 0 To teamnum - 1 Step 1
                 If SummerGameData(300 * (GroupID - 0) + Loop3) = GameSta Then
                     CntAdd += 1
                 End If

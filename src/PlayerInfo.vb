@@ -139,9 +139,9 @@ Public Class PlayerInfo
                 End Select
 
                 If List_flag = 0 Then
-                    ' The grade goes into column 0. The paint handlers read it back to find the
-                    ' player's slot block.
-                    DataGridView1.Rows.Add(New String() {work_nen, NameData1(Player(i).NameID1) & " " & NameData2(Player(i).NameID2)})
+                    ' The grade goes into column 0, and the row's Tag keeps the Player slot for the
+                    ' paint handlers.
+                    DataGridView1.Rows(DataGridView1.Rows.Add(New String() {work_nen, NameData1(Player(i).NameID1) & " " & NameData2(Player(i).NameID2)})).Tag = i
                     MaxPlayer += 1
                 End If
             End If
@@ -178,15 +178,8 @@ Public Class PlayerInfo
         ' With no listed rows there is no CurrentCell to read, so nothing is drawn.
         If MaxPlayer = 0 Then Exit Sub
 
-        ' The row index is used as the offset inside the grade's block of Player slots (grade 1
-        ' starts at 40, grade 2 at 20).
-        Select Case DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex).Value
-            Case 1
-                last_player = DataGridView1.CurrentCell.RowIndex + 40
-            Case 2
-                last_player = DataGridView1.CurrentCell.RowIndex + 20
-
-        End Select
+        ' Each row's Tag holds the Player slot it lists (see List_get).
+        last_player = DataGridView1.Rows(DataGridView1.CurrentCell.RowIndex).Tag
         ' Ratings become ring numbers as 16 minus the value divided by 6, so a higher rating lands
         ' closer to the outer edge. For example, a pitching sum of 180 gives 180/3/6 = 10, which
         ' is ring 6.
@@ -269,6 +262,7 @@ Public Class PlayerInfo
         MyPoints2(6) = New Point(110, 10 + (P_fu * 6) - StartP_Pf)
         last = MyPoints2.Length
         e.Graphics.DrawLines(Pens.Red, MyPoints2)
+        fnt.Dispose()
 
     End Sub
 
@@ -301,6 +295,7 @@ Public Class PlayerInfo
         e.Graphics.DrawString("学　年　" & DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex).Value, fnt, Brushes.Black, 120, 10)
         e.Graphics.DrawString("背番号　1", fnt, Brushes.Black, 190, 10)
         e.Graphics.DrawString("守　備　投手", fnt, Brushes.Black, 260, 10)
+        fnt.Dispose()
     End Sub
 
     ''' <summary>
@@ -316,13 +311,9 @@ Public Class PlayerInfo
         If Int(SysCls.SetSystemDate.ToString("yyMMdd")) <= 080414 Then
             Exit Sub
         End If
-        Select Case DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex).Value
-            Case 1
-                last_player = DataGridView1.CurrentCell.RowIndex + 40
-            Case 2
-                last_player = DataGridView1.CurrentCell.RowIndex + 20
-
-        End Select
+        ' With no listed rows there is no CurrentCell to read, so nothing is drawn.
+        If MaxPlayer = 0 Then Exit Sub
+        last_player = DataGridView1.Rows(DataGridView1.CurrentCell.RowIndex).Tag
         fnt = New Font("MS UI Gothic", 10, FontStyle.Bold)
         fnt2 = New Font("MS UI Gothic", 10)
         e.Graphics.DrawString("☆　総　合　", fnt, Brushes.Black, 20, 20)
@@ -341,6 +332,8 @@ Public Class PlayerInfo
         e.Graphics.DrawString("バント成功：" & Int(Player(last_player).PlayStatsSave(UBound(Player(last_player).PlayStatsSave) - 1).Stats9) & "/100", fnt2, Brushes.Black, 35, 185)
         e.Graphics.DrawString("☆　守　備　", fnt, Brushes.Black, 20, 200)
         e.Graphics.DrawString("キャッチ：" & Int(Player(last_player).PlayStatsSave(UBound(Player(last_player).PlayStatsSave) - 1).Stats10), fnt2, Brushes.Black, 35, 215)
+        fnt.Dispose()
+        fnt2.Dispose()
     End Sub
 
 
@@ -358,13 +351,9 @@ Public Class PlayerInfo
         If Int(SysCls.SetSystemDate.ToString("yyMMdd")) <= 080414 Then
             Exit Sub
         End If
-        Select Case DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex).Value
-            Case 1
-                last_player = DataGridView1.CurrentCell.RowIndex + 40
-            Case 2
-                last_player = DataGridView1.CurrentCell.RowIndex + 20
-
-        End Select
+        ' With no listed rows there is no CurrentCell to read, so nothing is drawn.
+        If MaxPlayer = 0 Then Exit Sub
+        last_player = DataGridView1.Rows(DataGridView1.CurrentCell.RowIndex).Tag
         ' The frame spans x 48–356 and y 10–160. The grey line at y 85 is the 50 mark.
         e.Graphics.DrawLine(Pens.DarkGray, 48, 85, 356, 85)
         e.Graphics.DrawRectangle(Pens.Black, 48, 10, 308, 150)
@@ -504,7 +493,8 @@ Public Class PlayerInfo
             BeforeY = 0
             SaveY = 0
             For p = 0 To UBound(Player(last_player).PlayStatsSave) - 1
-                SaveY = CInt(158 - (150 * (Int(Player(last_player).PlayStatsSave(p).Stats7) - 7000) / 0.9))
+                ' The range is 7000 at the bottom to 16000 at the top.
+                SaveY = CInt(158 - (150 * (Int(Player(last_player).PlayStatsSave(p).Stats7) - 7000) / 9000))
                 If p >= 1 Then
                     e.Graphics.DrawLine(Pens.Purple, BeforeX + 3, BeforeY + 2, 47 + (p * 28), SaveY + 2)
                     BeforeX = 47 + (p * 28)
@@ -571,6 +561,7 @@ Public Class PlayerInfo
                 e.Graphics.FillEllipse(Brushes.Pink, 47 + (p * 28), SaveY, 4, 4)
             Next p
         End If
+        fnt.Dispose()
     End Sub
 
     ''' <summary>

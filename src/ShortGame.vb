@@ -327,7 +327,7 @@ Module ShortGame
                             Case Is >= P_data.Para(3) * (PCheckA / 100)
                                 StrLog = "三振"
                                 GData.CountOut = GData.CountOut + 1
-                            Case Is >= P_data.Para(1) * (PCheckB / 100)
+                            Case Is >= P_data.Para(3) * (PCheckB / 100)
                                 StrLog = "ライナー"
                                 GData.CountOut = GData.CountOut + 1
                             Case Is >= P_data.Para(3) * (PCheckC / 100)

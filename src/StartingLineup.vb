@@ -286,6 +286,8 @@ Public Class StartingLineup
         e.Graphics.DrawLines(Pens.Red, dp4)
         tgb = New SolidBrush(Color.FromArgb(128, Color.Red))
         e.Graphics.FillPolygon(tgb, dp4)
+        tgb.Dispose()
+        fnt.Dispose()
 
         X = 0
         ' With a String, "= Nothing" is also true for "". An empty slot therefore draws only the
@@ -333,6 +335,7 @@ Public Class StartingLineup
         e.Graphics.DrawLines(Pens.Blue, dp5)
         kb = New SolidBrush(Color.FromArgb(128, Color.Blue))
         e.Graphics.FillPolygon(kb, dp5)
+        kb.Dispose()
     End Sub
 
     ''' <summary>
@@ -411,7 +414,8 @@ Public Class StartingLineup
             Exit Sub
         End If
         For x = 0 To 17
-            If List2_Idx(x).id = ListP_Idx(DataGridView1.CurrentCell.RowIndex) Then
+            ' An empty slot (no name) also has id 0, the first Player slot, so it never matches.
+            If List2_Idx(x).id = ListP_Idx(DataGridView1.CurrentCell.RowIndex) And List2_Idx(x).name <> Nothing Then
                 List2_Idx(x).id = List2_Idx(DataGridView2.CurrentCell.RowIndex).id
                 List2_Idx(x).name = List2_Idx(DataGridView2.CurrentCell.RowIndex).name
                 DataGridView2.Item(1, x).Value = List2_Idx(DataGridView2.CurrentCell.RowIndex).name
@@ -429,9 +433,8 @@ Public Class StartingLineup
     End Sub
 
     ''' <summary>
-    ''' Fills all 18 slots from the first 18 rows of the current list. The list must have at least
-    ''' 18 rows, or the DataGridView1 and ListP_Idx lookups go out of range. Positions are left
-    ''' unchanged; only their labels are refreshed.
+    ''' Fills the 18 slots from the first 18 rows of the current list; a shorter list fills as many
+    ''' slots as it has rows. Positions are left unchanged; only their labels are refreshed.
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim x As Integer
@@ -439,7 +442,7 @@ Public Class StartingLineup
         If MaxPlayer = 0 Then
             Exit Sub
         End If
-        For x = 0 To 17
+        For x = 0 To Math.Min(17, MaxPlayer - 1)
             DataGridView2.Item(1, x).Value = DataGridView1.Item(1, x).Value
             List2_Idx(x).id = ListP_Idx(x)
             List2_Idx(x).name = CStr(DataGridView1.Item(1, x).Value)

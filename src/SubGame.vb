@@ -431,6 +431,7 @@ Public Class SubGame
                 e.Graphics.FillRectangle(Brushes.Silver, 100, 100, 600, 300)
                 e.Graphics.DrawString(PData.FName, font6, Brushes.Black, 150, 125)
                 e.Graphics.DrawString(PData.SName, font6, Brushes.Black, 450, 300)
+                font6.Dispose()
                 btnEnd.Visible = False
                 ATFlag = 1
                 game_idx = 1
@@ -451,6 +452,10 @@ Public Class SubGame
                 UpDateDsp(30)
 
             End If
+            font.Dispose()
+            font2.Dispose()
+            font3.Dispose()
+            font5.Dispose()
 
         Catch ex As Exception
             err_log("15")
@@ -695,6 +700,8 @@ Public Class SubGame
                         Select_MesSet(9)
                     Case "ファインプレー"
                         Select_MesSet(10)
+                    Case "フォアボール"
+                        Select_MesSet(14)
                     Case "ストライク"
                         SKidx = tmp_S
                         BLidx = tmp_B
@@ -798,7 +805,7 @@ Public Class SubGame
                 dspmes_set("打ち上げてしまった！", 1)
                 UpDateDsp(30)
 
-                rd_num = rd.Next(0, 8)    'どのプレイヤーがヒットの場合に取るのか？
+                rd_num = rd.Next(0, 9)    'どのプレイヤーがヒットの場合に取るのか？
                 rd_num2 = rd.Next(0, 2)    'スタートの方向
 
                 Select Case rd_num
@@ -1006,7 +1013,7 @@ Public Class SubGame
                 dspmes_set("カキーン！", 1)
                 UpDateDsp(30) 'ここにスイングする音を入れる(カキーン)
 
-                rd_num = rd.Next(0, 5)    'どのプレイヤーがヒットの場合に取るのか？
+                rd_num = rd.Next(0, 6)    'どのプレイヤーがヒットの場合に取るのか？
                 rd_num2 = rd.Next(0, 2)    'スタートの方向
 
                 Select Case rd_num
@@ -1168,7 +1175,7 @@ Public Class SubGame
                 dspmes_set("カキーン！", 1)
                 UpDateDsp(30) 'ここにスイングする音を入れる(カキーン)
 
-                rd_num = rd.Next(0, 2)    'どのプレイヤーがヒットの場合に取るのか？
+                rd_num = rd.Next(0, 3)    'どのプレイヤーがヒットの場合に取るのか？
 
                 Select Case rd_num
                     Case 0
@@ -1418,6 +1425,9 @@ Public Class SubGame
             '****************************************************************************
             '打球外データセット
             '****************************************************************************
+            Case 14 'フォアボール
+                dspmes_set("フォアボール！", 1)
+                UpDateDsp(30)
             Case 11 'ストレート（ストライク）
                 rd_num = rd.Next(0, 2)
                 Select Case rd_num
@@ -1609,10 +1619,10 @@ Public Class SubGame
         'メインゲームログから塁の番号を取得（描画の是非を決める際の処理にまわす）
         '***************************************************************************
         Select Case id
-            ' Every batted-ball outcome takes the runners from the log and moves to the next log
-            ' entry, which makes DoWork announce the next batter. A foul (13) stays on the same
-            ' entry.
-            Case 0 To 10
+            ' Every batted-ball outcome and a walk (14) take the runners from the log and move to
+            ' the next log entry, which makes DoWork announce the next batter. A foul (13) stays
+            ' on the same entry.
+            Case 0 To 10, 14
                 Rn1 = MainGameLog(game_idx).R1
                 Rn2 = MainGameLog(game_idx).R2
                 Rn3 = MainGameLog(game_idx).R3

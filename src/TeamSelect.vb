@@ -170,6 +170,9 @@ Public Class TeamSelect
             If TV.SelectedNode Is Nothing Then
                 e.Graphics.DrawString("地域を選択してください。", rgnL, Brushes.White, 20, 20)
                 StartFlag = 1
+                rgnL.Dispose()
+                rgnM.Dispose()
+                rgnS.Dispose()
                 Exit Sub
             End If
 
@@ -224,6 +227,7 @@ Public Class TeamSelect
                 sobj = New Pen(Drawing.Color.White, 3)
                 sobj.LineJoin = Drawing2D.LineJoin.Bevel
                 e.Graphics.DrawRectangle(sobj, New Rectangle(20, 150, 330, 200))
+                sobj.Dispose()
                 e.Graphics.FillRectangle(Brushes.White, 30, 140, 80, 20)
                 e.Graphics.DrawString("注目高校", rgnS, Brushes.Red, 40, 143)
 
@@ -239,6 +243,9 @@ Public Class TeamSelect
                 e.Graphics.DrawString("全国大会出場　難度：     C", rgnM, Brushes.White, 30, 100)
                 StartFlag = 0
             End If
+            rgnL.Dispose()
+            rgnM.Dispose()
+            rgnS.Dispose()
 
         Catch ex As Exception
             Call FrmShow.err_log("21")
@@ -350,6 +357,6 @@ Public Class TeamSelect
 
 
         Next
-
+        rgnS.Dispose()
     End Sub
 End Class

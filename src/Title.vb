@@ -85,7 +85,8 @@ Public NotInheritable Class Title
             If System.IO.File.Exists(FileName) = False Or _
                 System.IO.File.Exists(FileName2) = False Or _
                 System.IO.File.Exists(FileName3) = False Or _
-                System.IO.File.Exists(FileName4) = False Then
+                System.IO.File.Exists(FileName4) = False Or _
+                System.IO.File.Exists(FileName5) = False Then
 
                 MsgBox("データファイルが見つかりません。", , "BaseBall Simulation Ver0.003")
                 End_Event()

@@ -468,7 +468,8 @@ Public Class TournamentDsp
             End If
         Next
 
-
+        ft.Dispose()
+        ft2.Dispose()
     End Sub
 
     ''' <summary>
@@ -952,6 +953,9 @@ Public Class TournamentDsp
 
             End If
 
+            ft.Dispose()
+            ft2.Dispose()
+
         Catch ex As Exception
             err_log("26")
         End Try
@@ -1041,6 +1045,10 @@ Public Class TournamentDsp
 
                 End If
             Next
+
+            ft.Dispose()
+            ft2.Dispose()
+            ft3.Dispose()
 
         Catch ex As Exception
             err_log("37")

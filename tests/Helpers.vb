@@ -105,6 +105,17 @@ Module Helpers
     End Sub
 
     ''' <summary>
+    ''' Runs a screen's paint handler for control c onto a bitmap, as a repaint does, and returns it.
+    ''' </summary>
+    Function Painted(ByVal screen As Form, ByVal handler As String, ByVal c As Control) As Bitmap
+        Dim b As New Bitmap(c.Width, c.Height)
+        Using g As Graphics = Graphics.FromImage(b)
+            screen.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(screen, New Object() {c, New PaintEventArgs(g, c.ClientRectangle)})
+        End Using
+        Return b
+    End Function
+
+    ''' <summary>
     ''' Runs action, answering with OK the message box it shows; returns the box's text, or Nothing
     ''' when none showed.
     ''' </summary>

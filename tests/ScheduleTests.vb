@@ -16,6 +16,14 @@ Public Class ScheduleTests
         NextDayUntil(4, 15)
         Assert.Equal(before + 1, UBound(Player(40).PlayStatsSave))
         Assert.True(Player(40).PlayStatsSave(before).Stats1 > 0)
+        ' An event that fails is logged, and the day's buttons come back.
+        Dim log As String = AppDomain.CurrentDomain.BaseDirectory & "error.log"
+        Dim logged As Integer = If(File.Exists(log), File.ReadAllLines(log).Length, 0)
+        NextDayUntil(5, 14)
+        Player(41).PlayStatsSave = Nothing
+        FormMain.MF_btn1.PerformClick()
+        Assert.True(FormMain.MF_btn1.Enabled)
+        Assert.EndsWith(" 38", File.ReadAllLines(log)(logged))
     End Sub
 
     <Fact>
@@ -34,6 +42,34 @@ Public Class ScheduleTests
         FormPInfo.ComboBox1.SelectedIndex = 1
         Assert.Equal(20, FormPInfo.DataGridView1.Rows.Count)
         AssertBackToSchedule(FormPInfo, FormPInfo.btn_back)
+    End Sub
+
+    <Fact>
+    Sub TeamInfo_DrawsTheSelectedPlayerAndAnEmptyList()
+        NewGame()
+        NextDayUntil(4, 16)
+        ' A third-year in slot 5, as a club has from its second year on.
+        Player(5) = Player(59)
+        FormMain.MF_btn2.PerformClick()
+        FormMain.Sub_B01.PerformClick()
+        Dim f As PlayerInfo = FormPInfo
+        Assert.Equal(21, f.DataGridView1.Rows.Count)
+        ' Each row draws its own player: the third-year first, the last first-year last.
+        For Each row As Integer In New Integer() {0, 20}
+            f.DataGridView1.CurrentCell = f.DataGridView1.Item(1, row)
+            Painted(f, "Panel3_Paint", f.Panel3)
+            Painted(f, "GroupBox2_Paint", f.GroupBox2)
+        Next
+        ' The hit-distance line is drawn inside the graph's frame.
+        RaiseClick(f.Gra7)
+        Dim graph As Bitmap = Painted(f, "Panel5_Paint", f.Panel5)
+        Assert.Contains(Enumerable.Range(48, 308).SelectMany(Function(x) Enumerable.Range(10, 150).Select(Function(y) graph.GetPixel(x, y).ToArgb())), Function(c) c = Color.Purple.ToArgb())
+        ' A grade with no players draws nothing.
+        f.ComboBox1.SelectedIndex = 2
+        Assert.Equal(0, f.DataGridView1.Rows.Count)
+        Painted(f, "GroupBox2_Paint", f.GroupBox2)
+        Painted(f, "Panel5_Paint", f.Panel5)
+        AssertBackToSchedule(f, f.btn_back)
     End Sub
 
     <Fact>
@@ -119,6 +155,33 @@ Public Class ScheduleTests
         Assert.Equal(9, f.DataGridView2.Rows.Count)
         Assert.Equal("控", f.DataGridView2.Item(0, 0).Value)
 
+        AssertBackToSchedule(f, f.btn_back)
+    End Sub
+
+    <Fact>
+    Sub StartingLineup_PlacesTheFirstSlotsPlayerAndFillsFromAShortList()
+        NewGame()
+        NextDayUntil(4, 7)
+        ' A third-year in Player slot 0, as a club has from its second year on.
+        Player(0) = Player(59)
+        FormMain.MF_btn3.PerformClick()
+        FormMain.Sub_B03.PerformClick()
+        Dim f As StartingLineup = FormStartingLineup
+        Dim third As String = CStr(f.DataGridView1.Item(1, 0).Value)
+        ' 入れ替え: a first-year into slot 6, then the third-year in his place; slot 1 stays empty.
+        f.DataGridView1.CurrentCell = f.DataGridView1.Item(1, 1)
+        f.DataGridView2.CurrentCell = f.DataGridView2.Item(1, 5)
+        f.Button3.PerformClick()
+        f.DataGridView1.CurrentCell = f.DataGridView1.Item(1, 0)
+        f.Button3.PerformClick()
+        Assert.Equal(third, List2_Idx(5).name)
+        Assert.Equal(0, List2_Idx(5).id)
+        Assert.True(String.IsNullOrEmpty(List2_Idx(0).name))
+        ' 自動 with the 3年生 filter, which lists one player, fills slot 1 alone.
+        f.ComboBox1.SelectedIndex = 3
+        Assert.Equal(1, f.DataGridView1.Rows.Count)
+        f.Button4.PerformClick()
+        Assert.Equal(third, List2_Idx(0).name)
         AssertBackToSchedule(f, f.btn_back)
     End Sub
 

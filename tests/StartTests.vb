@@ -7,6 +7,7 @@ Public Class StartTests
         Assert.True(UBound(NameData2) >= 999)
         Assert.True(UBound(NameData3) >= 999)
         Assert.Contains("東東京", KnData(13).KnName)
+        Assert.DoesNotContain(ChrW(0).ToString(), KnData(13).KnName)
         Assert.Equal(49, KnData.Length)
         For Each kn In KnData
             Assert.Equal(kn.KnData3, ScData.Count(Function(sc) sc.ScData1 = kn.KnData1))

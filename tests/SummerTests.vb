@@ -133,6 +133,12 @@ Public Class SummerTests
         Assert.Equal(KnData(13).KnData3, f.ComboBox2.Items.Count)
         f.ComboBox2.SelectedIndex = 0
         Assert.Equal(60, f.DV2.Rows.Count)
+        ' With the user's school named after another one and a suffix, choosing that other one
+        ' loads it and not the user's.
+        ScData(UBound(ScData)).ScName = CStr(f.ComboBox2.Items(1)).Trim & "二"
+        f.ComboBox2.SelectedIndex = 1
+        Dim chosen As Integer = GetType(MainGame).GetField("ScDataIdx", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+        Assert.Equal(f.ComboBox2.Text.Trim, ScData(chosen).ScName.Trim)
         GameEnd_Flag = 0
         f.Button1.PerformClick()
         Assert.Equal(1, GameEnd_Flag)
