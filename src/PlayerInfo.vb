@@ -271,6 +271,8 @@ Public Class PlayerInfo
         ' Every paint handler reads CurrentCell, so the whole form is repainted for the new
         ' selection.
         Me.Refresh()
+        ' Mono's form Refresh leaves the group box as it was.
+        GroupBox2.Refresh()
     End Sub
 
 

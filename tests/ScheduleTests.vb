@@ -60,6 +60,11 @@ Public Class ScheduleTests
             Painted(f, "Panel3_Paint", f.Panel3)
             Painted(f, "GroupBox2_Paint", f.GroupBox2)
         Next
+        ' A click on a row repaints the sports-test box as well.
+        Dim repainted As Boolean = False
+        AddHandler f.GroupBox2.Paint, Sub() repainted = True
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DataGridView1, New Object() {New DataGridViewCellEventArgs(1, 20)})
+        Assert.True(repainted)
         ' The hit-distance line is drawn inside the graph's frame.
         RaiseClick(f.Gra7)
         Dim graph As Bitmap = Painted(f, "Panel5_Paint", f.Panel5)
