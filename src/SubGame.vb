@@ -806,7 +806,7 @@ Public Class SubGame
                 UpDateDsp(30)
 
                 rd_num = rd.Next(0, 9)    'どのプレイヤーがヒットの場合に取るのか？
-                rd_num2 = rd.Next(0, 2)    'スタートの方向
+                rd_num2 = rd.Next(0, 3)    'スタートの方向
 
                 Select Case rd_num
                     Case 0
