@@ -291,7 +291,7 @@ Public Class MainForm
 
             ' Every load resets money to 50 and all win, loss and draw tallies to zero.
             SysDate.Text = SysCls.SetSystemDate.ToString("yyyy年MM月dd日")
-            Me.Text = "BaseBall Simulation Ver0.003"
+            Me.Text = GameTitle
             DefMony = 50
             TotalWin = 0
             TotalLose = 0
@@ -625,7 +625,7 @@ Public Class MainForm
                 ' so 625 prints as "0 6月2 5日".
                 StartDate = Schedule(i1 + idx).iDate.ToString("0 0月0 0日")
                 ' ＠＠ becomes the game year counted from 2008, so 2008 gives 1 and 2010 gives 3.
-                EndDate = Schedule(i1 + idx).sName.Replace("＠＠", SysCls.SetSystemDate.Year - 2008 + 1)
+                EndDate = Schedule(i1 + idx).sName.Replace("＠＠", SysCls.SetSystemDate.Year - MainSysYear + 1)
             End If
 
             Select Case idx

@@ -4,7 +4,7 @@ Module MakeData
     Dim List_flag As Integer
     Public Sub ChrMake(ByVal SetYear As Integer)
         Try
-            Dim NetPath As String = DirName & "\" & SetYear & ""
+            Dim NetPath As String = DirName & "\" & SetYear & FileStr
             Dim One_Data(1600000) As Byte
             Dim tmpRnd As Integer
             Dim tmpWkByte() As Byte
@@ -206,10 +206,10 @@ Module MakeData
         Dim kloob As Integer
         Dim matome As Integer
         For matome = 0 To LoopCount
-            NetPath = DirName & "\" & SetYear - matome & ""
+            NetPath = DirName & "\" & SetYear - matome & FileStr
             'ファイル有無チェックFILE-NO-CHECK
             If System.IO.File.Exists(NetPath) = False Then
-                MsgBox("データファイルが見つかりません。", vbOKOnly, "BaseBall Simulation Ver0.003")
+                MsgBox("データファイルが見つかりません。", vbOKOnly, GameTitle)
                 End_Event()
             End If
             'ファイル読込READ-FILE
@@ -280,19 +280,19 @@ Module MakeData
         Try
             Dim NetPath As String = SysDirName & "\" & "systemE"
             If System.IO.File.Exists(NetPath) = False Then
-                MsgBox("データファイルが見つかりません。", vbOKOnly, "BaseBall Simulation Ver0.003")
+                MsgBox("データファイルが見つかりません。", vbOKOnly, GameTitle)
                 End_Event()
             End If
             bParaData1 = IO.File.ReadAllBytes(NetPath)
             NetPath = SysDirName & "\" & "systemF"
             If System.IO.File.Exists(NetPath) = False Then
-                MsgBox("データファイルが見つかりません。", vbOKOnly, "BaseBall Simulation Ver0.003")
+                MsgBox("データファイルが見つかりません。", vbOKOnly, GameTitle)
                 End_Event()
             End If
             bParaData2 = IO.File.ReadAllBytes(NetPath)
             NetPath = SysDirName & "\" & "systemG"
             If System.IO.File.Exists(NetPath) = False Then
-                MsgBox("データファイルが見つかりません。", vbOKOnly, "BaseBall Simulation Ver0.003")
+                MsgBox("データファイルが見つかりません。", vbOKOnly, GameTitle)
                 End_Event()
             End If
             ' After this read bParaData2 holds the bytes of systemG, which ADDGetMyTeam slices
@@ -801,10 +801,10 @@ Module MakeData
         Dim NameKey1 As Short
         Dim NameKey2 As Short
         Dim Loop1 As Integer
-        NetPath = DirName & "\" & SetYear & ""
+        NetPath = DirName & "\" & SetYear & FileStr
         'ファイル有無チェックFILE-NO-CHECK
         If System.IO.File.Exists(NetPath) = False Then
-            MsgBox("データファイルが見つかりません。", vbOKOnly, "BaseBall Simulation Ver0.003")
+            MsgBox("データファイルが見つかりません。", vbOKOnly, GameTitle)
             End_Event()
         End If
         'ファイル読込READ-FILE

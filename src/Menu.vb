@@ -1,7 +1,7 @@
 Public Class Menu
 
     Private Sub Menu_btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_btn1.Click
-        Call FrmShow.Show_frm(&H4)
+        Call FrmShow.Show_frm(4)
         ' Hide rather than Close, so FormClosing and End_Event do not run when a new game starts.
         Hide()
     End Sub
@@ -19,7 +19,7 @@ Public Class Menu
     End Sub
 
     Private Sub Menu_btn11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_btn11.Click
-        Call FrmShow.Show_frm(&H6)
+        Call FrmShow.Show_frm(6)
     End Sub
 
     Private Sub Menu_btn10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_btn10.Click
@@ -45,7 +45,7 @@ Public Class Menu
 
     Private Sub Menu_btn5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_btn5.Click
         '試合経過表示
-        Call FrmShow.Show_frm(&H7)
+        Call FrmShow.Show_frm(7)
     End Sub
 
     Private Sub Menu_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
@@ -54,6 +54,6 @@ Public Class Menu
     End Sub
 
     Private Sub Menu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = "BaseBall Simulation Ver0.003"
+        Me.Text = GameTitle
     End Sub
 End Class

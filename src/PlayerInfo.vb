@@ -43,7 +43,7 @@ Public Class PlayerInfo
         '//=========================================================
         '//　初期処理
         '//=========================================================
-        Me.Text = "BaseBall Simulation Ver0.003" '// タイトル
+        Me.Text = GameTitle '// タイトル
 
         Call List_get() 'ListBox ロード
 

@@ -57,6 +57,6 @@ Public Class SetTraning
 
     Private Sub SetTraning_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This replaces the designer's title text.
-        Me.Text = "BaseBall Simulation Ver0.003"
+        Me.Text = GameTitle
     End Sub
 End Class

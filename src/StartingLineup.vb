@@ -44,7 +44,7 @@ Public Class StartingLineup
         Dim x As Integer
         Dim y As Integer
 
-        Me.Text = ("BaseBall Simulation Ver0.003")
+        Me.Text = GameTitle
         For x = 0 To 8
             DataGridView2.Rows.Add(New String() {CStr(x + 1), " ", ""})
             Select Case x + 1

@@ -65,7 +65,7 @@ Public Class SubGame
     Sub SubGame_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '画面初期設定（タイトル名、画面状態）
-        Me.Text = "BaseBall Simulation Ver0.003"
+        Me.Text = GameTitle
 
         '試合経過データ初期設定
         ReDim SubGame_DataS.Score(0)

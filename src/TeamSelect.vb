@@ -119,7 +119,7 @@ Public Class TeamSelect
         ' A failure at any step skips the remaining steps and is logged as "20".
         Try
 
-            Me.Text = "BaseBall Simulation Ver0.003"
+            Me.Text = GameTitle
             ' Must be set before DoWork calls ReportProgress, which throws otherwise.
             BW.WorkerReportsProgress = True
             lbl_sta.Text = ""

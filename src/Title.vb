@@ -88,7 +88,7 @@ Public NotInheritable Class Title
                 System.IO.File.Exists(FileName4) = False Or _
                 System.IO.File.Exists(FileName5) = False Then
 
-                MsgBox("データファイルが見つかりません。", , "BaseBall Simulation Ver0.003")
+                MsgBox("データファイルが見つかりません。", , GameTitle)
                 End_Event()
             End If
 

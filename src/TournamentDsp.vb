@@ -102,7 +102,7 @@ Public Class TournamentDsp
 
         Try
 
-            Me.Text = "BaseBall Simulation Ver0.003"
+            Me.Text = GameTitle
 
             ' UserPaint and AllPaintingInWmPaint together with DoubleBuffered let the form paint
             ' into a back buffer, so the bracket does not flicker while scrolling.

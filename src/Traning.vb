@@ -14,7 +14,7 @@ Public Class Traning
     End Sub
 
     Private Sub Traning_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = "BaseBall Simulation Ver0.003"
+        Me.Text = GameTitle
         Call List_get()
     End Sub
 
