@@ -203,7 +203,7 @@ Module MakeData
         Dim yInfo(2) As Integer
         Dim mInfo(2) As Integer
         Dim NetPath As String
-        Dim kloob As Integer
+        Dim RecPos As Integer
         Dim matome As Integer
         For matome = 0 To LoopCount
             NetPath = DirName & "\" & SetYear - matome & FileStr
@@ -217,22 +217,22 @@ Module MakeData
             nRead = 0
             ' Records are 20 bytes, and the team's players are the 20 records starting at record
             ' TeamCode. TeamCode 3 reads bytes 60 to 459. A shorter file yields fewer players.
-            For kloob = (TeamCode * 20) To UBound(One_Data1) - 20 + 0 Step 20
+            For RecPos = (TeamCode * 20) To UBound(One_Data1) - 20 Step 20
                 Byte_Work1 = New Byte() {0, 0}
-                Byte_Work1(0) = One_Data1(kloob)
-                Byte_Work1(1) = One_Data1(kloob + 1)
+                Byte_Work1(0) = One_Data1(RecPos)
+                Byte_Work1(1) = One_Data1(RecPos + 1)
                 ' The keys index NameData1 and NameData2 directly. Those arrays must cover every
                 ' stored key, up to 24072 and 999 as ChrMake writes them.
                 NameKey1 = BitConverter.ToInt16(Byte_Work1, 0)
-                Byte_Work1(0) = One_Data1(kloob + 2)
-                Byte_Work1(1) = One_Data1(kloob + 3)
+                Byte_Work1(0) = One_Data1(RecPos + 2)
+                Byte_Work1(1) = One_Data1(RecPos + 3)
                 NameKey2 = BitConverter.ToInt16(Byte_Work1, 0)
-                yInfo(0) = One_Data1(kloob + 4)
-                yInfo(1) = One_Data1(kloob + 5)
-                yInfo(2) = One_Data1(kloob + 6)
-                mInfo(0) = One_Data1(kloob + 7)
-                mInfo(1) = One_Data1(kloob + 8)
-                mInfo(2) = One_Data1(kloob + 9)
+                yInfo(0) = One_Data1(RecPos + 4)
+                yInfo(1) = One_Data1(RecPos + 5)
+                yInfo(2) = One_Data1(RecPos + 6)
+                mInfo(0) = One_Data1(RecPos + 7)
+                mInfo(1) = One_Data1(RecPos + 8)
+                mInfo(2) = One_Data1(RecPos + 9)
                 '名前作成
                 Select Case (SetYear - matome - 2005) Mod 3
                     Case 0
@@ -314,12 +314,12 @@ Module MakeData
     ''' winner's value becomes GameSta + 1.
     ''' </summary>
     Public Sub MakeTournament(ByVal GameSta As Integer, ByVal GroupID As Integer)
-        Dim NameKey As Integer
-        Dim tmpPtr As Integer
+        Dim BlockSize As Integer
+        Dim BlockRest As Integer
         Dim nAdd As Integer
         Dim CntAdd As Integer
         Dim NowTeamCount As Integer
-        Dim Asynod As Integer
+        Dim OddFlag As Integer
         Dim TomurnmentFlag As Integer
         Dim Loop1 As Integer
         Dim Loop2 As Integer
@@ -360,22 +360,21 @@ Module MakeData
             ReDim StuTeamData1(teamnum - 1)
             ' Each group owns 300 bytes in SummerGameMake and SummerGameData, so a group holds at
             ' most 300 teams. SummerGameMake gives the bracket order as indexes into ToScData.
-            Array.Copy(SummerGameMake, (300 * (GroupID - 0)), StuTeamData1, 0, teamnum)
+            Array.Copy(SummerGameMake, 300 * GroupID, StuTeamData1, 0, teamnum)
 
             Dim StuTeamData() As Byte
             ReDim StuTeamData(teamnum - 1)
-            ReDim StuTeamData(teamnum - 1)
             '上がったチームリスト
-            Array.Copy(SummerGameData, (300 * (GroupID - 0)), StuTeamData, 0, teamnum)
+            Array.Copy(SummerGameData, 300 * GroupID, StuTeamData, 0, teamnum)
             If GameSta = 1 Then
                 For Loop3 = 0 To teamnum - 1 Step 1
-                    SummerGameData(300 * (GroupID - 0) + Loop3) = GameSta
+                    SummerGameData(300 * GroupID + Loop3) = GameSta
                 Next Loop3
             End If
             ' CntAdd ends as 1 plus the number of slots at round GameSta. CntAdd - 1 is the count
             ' that names the quarterfinal, semifinal and final.
             For Loop3 = 0 To teamnum - 1 Step 1
-                If SummerGameData(300 * (GroupID - 0) + Loop3) = GameSta Then
+                If SummerGameData(300 * GroupID + Loop3) = GameSta Then
                     CntAdd += 1
                 End If
             Next Loop3
@@ -401,17 +400,17 @@ Module MakeData
             'グループ構造体を作成(グリナー分+1
             ReDim GroupList(greenerCount)
             ' Teams are spread evenly over the GroupList entries, and the remainder goes one each
-            ' to entries 2, 3 and so on. With 22 teams, greenerCount is 4, NameKey 5 and tmpPtr 2,
-            ' so entries 1 to 4 get 5, 6, 6 and 5 slots.
-            NameKey = Int((UBound(StuTeamData1) + 1) / greenerCount)
-            tmpPtr = (UBound(StuTeamData1) + 1) Mod greenerCount
+            ' to entries 2, 3 and so on. With 22 teams, greenerCount is 4, BlockSize 5 and
+            ' BlockRest 2, so entries 1 to 4 get 5, 6, 6 and 5 slots.
+            BlockSize = Int((UBound(StuTeamData1) + 1) / greenerCount)
+            BlockRest = (UBound(StuTeamData1) + 1) Mod greenerCount
             For Loop1 = 1 To greenerCount
-                If (Loop1 <= (tmpPtr + 1) And CBool(tmpPtr + 1 <> 1)) And Loop1 <> 1 Then
-                    ReDim GroupList(Loop1).Team(NameKey + 1)
-                    nAdd = NameKey + 1
+                If (Loop1 <= (BlockRest + 1) And BlockRest <> 0) And Loop1 <> 1 Then
+                    ReDim GroupList(Loop1).Team(BlockSize + 1)
+                    nAdd = BlockSize + 1
                 Else
-                    ReDim GroupList(Loop1).Team(NameKey)
-                    nAdd = NameKey
+                    ReDim GroupList(Loop1).Team(BlockSize)
+                    nAdd = BlockSize
                 End If
                 If nAdd > NokoriTeamCount Then
                     NokoriTeamCount = nAdd
@@ -431,7 +430,7 @@ Module MakeData
                 For Loop2 = 1 To UBound(GroupList(Loop1).Team)
                     tmpKeepID2 = tmpKeepID2 + 1
 
-                    If SummerGameData(300 * (GroupID - 0) + tmpKeepID2 - 1) = GameSta Then
+                    If SummerGameData(300 * GroupID + tmpKeepID2 - 1) = GameSta Then
 
                         tmpTeamID1(TomurnmentFlag) = StuTeamData1(tmpKeepID2 - 1)
                         tmpTeamID2(TomurnmentFlag - 1) = tmpKeepID2 - 1
@@ -444,7 +443,7 @@ Module MakeData
                 If GreenerTeamID <> -1 And tmpKeepID > 1 Then
                     NowTeamCount = 0
                     GreenerTeamID = -1
-                    SummerGameData(300 * (GroupID - 0) + GreenerTeamPtr) = GameSta + 1
+                    SummerGameData(300 * GroupID + GreenerTeamPtr) = GameSta + 1
                 End If
                 ' In round 3, when the largest block has more than 4 slots, a held team advances.
                 ' The first survivor of this block advances with it when the last two blocks are
@@ -453,8 +452,8 @@ Module MakeData
                     If (UBound(GroupList(greenerCount).Team) = UBound(GroupList(greenerCount - 1).Team) Or UBound(GroupList(greenerCount - 1).Team) = 4) Then
                         NowTeamCount = 0
                         GreenerTeamID = -1
-                        SummerGameData(300 * (GroupID - 0) + GreenerTeamPtr) = GameSta + 1
-                        SummerGameData(300 * (GroupID - 0) + tmpTeamID2(0)) = GameSta + 1
+                        SummerGameData(300 * GroupID + GreenerTeamPtr) = GameSta + 1
+                        SummerGameData(300 * GroupID + tmpTeamID2(0)) = GameSta + 1
                     End If
 
                 End If
@@ -507,28 +506,28 @@ Module MakeData
 
 
                     ' Only 2, 4, 6 and 8 survivors count as even. Any other count, including 10,
-                    ' sets Asynod, so the pairing loop starts at the second survivor.
+                    ' sets OddFlag, so the pairing loop starts at the second survivor.
                     Select Case tmpKeepID
                         Case 2, 4, 6, 8
-                            Asynod = 0
+                            OddFlag = 0
                         Case Else
-                            Asynod = 1
+                            OddFlag = 1
                     End Select
                     'ファイナルブロックチームを探す
                     GameKeyFlag = 1
                     GreenerDumyFlag = 1
                     '一回戦でかちぬきチームが一組しかないとき、不戦勝とする
-                    If Asynod = 1 And (SubGame_Title = "1回戦" Or SubGame_Title = "2回戦" Or SubGame_Title = "3回戦" Or SubGame_Title = "4回戦" Or SubGame_Title = "5回戦") Then
-                        SummerGameData(300 * (GroupID - 0) + tmpTeamID2(GameKeyFlag - 1)) = GameSta + 1
+                    If OddFlag = 1 And (SubGame_Title = "1回戦" Or SubGame_Title = "2回戦" Or SubGame_Title = "3回戦" Or SubGame_Title = "4回戦" Or SubGame_Title = "5回戦") Then
+                        SummerGameData(300 * GroupID + tmpTeamID2(GameKeyFlag - 1)) = GameSta + 1
                         GreenerDumyFlag = GreenerDumyFlag + 1
                         GameKeyFlag = 2
                     End If
-                    For Loop2 = 1 + Asynod To tmpKeepID
+                    For Loop2 = 1 + OddFlag To tmpKeepID
                         ' When the step of two lands on the last survivor, it has no partner and
                         ' advances without playing.
                         If Loop2 >= tmpKeepID Then
                             '不戦勝なので次の回戦へ
-                            SummerGameData(300 * (GroupID - 0) + tmpTeamID2(GreenerDumyFlag - 1) - 1) = GameSta + 1
+                            SummerGameData(300 * GroupID + tmpTeamID2(GreenerDumyFlag - 1) - 1) = GameSta + 1
                             GreenerDumyFlag = GreenerDumyFlag + 1
                         Else
                             If tmpKeepID > 8 And GameSta = 3 Then
@@ -536,8 +535,8 @@ Module MakeData
                                     NowTeamCount = 1
                                     '設定
 
-                                    SummerGameData(300 * (GroupID - 0) + tmpTeamID1(Loop2 + 1)) = GameSta + 1
-                                    SummerGameData(300 * (GroupID - 0) + tmpTeamID1(Loop2 + 2)) = GameSta + 1
+                                    SummerGameData(300 * GroupID + tmpTeamID1(Loop2 + 1)) = GameSta + 1
+                                    SummerGameData(300 * GroupID + tmpTeamID1(Loop2 + 2)) = GameSta + 1
                                 End If
                             End If
 
@@ -574,13 +573,13 @@ Module MakeData
                             ' sends the second team on. The winner's slot is set to round GameSta
                             ' + 1.
                             If GData.FScore(0) > GData.SScore(0) Then
-                                SummerGameData(300 * (GroupID - 0) + tmpTeamID2(Loop2 - 1)) = GameSta + 1
+                                SummerGameData(300 * GroupID + tmpTeamID2(Loop2 - 1)) = GameSta + 1
                                 '優勝の場合
                                 If GameResult(GroupID).Result(4) = 1 Then
                                     SummerGameTeam(GroupID - 1) = tmpTeamID1(Loop2)
                                 End If
                             Else
-                                SummerGameData(300 * (GroupID - 0) + tmpTeamID2(Loop2)) = GameSta + 1
+                                SummerGameData(300 * GroupID + tmpTeamID2(Loop2)) = GameSta + 1
                                 If GameResult(GroupID).Result(4) = 1 Then
                                     SummerGameTeam(GroupID - 1) = tmpTeamID1(Loop2 + 1)
                                 End If
@@ -623,7 +622,7 @@ Module MakeData
                 '不戦勝とする
                 NowTeamCount = 0
                 GreenerTeamID = -1
-                SummerGameData(300 * (GroupID - 0) + GreenerTeamPtr) = GameSta + 1
+                SummerGameData(300 * GroupID + GreenerTeamPtr) = GameSta + 1
             End If
 
         Catch ex As Exception
@@ -650,9 +649,9 @@ Module MakeData
                 ' j runs from i to size - 1, including i itself, which gives every order the same
                 ' chance.
                 Dim j As Integer = randomizer.Next(i, size)
-                Dim tmp As Integer = array(j)
+                Dim tmp As Byte = array(j)
                 array(j) = array(i)
-                array(i) = CType(tmp, Byte)
+                array(i) = tmp
             Next
 
             Return array
@@ -672,7 +671,7 @@ Module MakeData
         Exiting = True
         ' Application.Exit returns to its caller, so code after an End_Event call keeps running
         ' until control gets back to the message loop.
-        Application.[Exit]()
+        Application.Exit()
         Exiting = False
     End Sub
     Public Sub MakeKousien(ByVal iDay As Integer)
@@ -813,7 +812,6 @@ Module MakeData
 
         Dim Sdata As Int32
         Dim pBuf As IntPtr
-        Dim tmpData As Object
 
 
         '前半20はAチーム　１章はBチーム　2章はCチーム
@@ -850,8 +848,8 @@ Module MakeData
             mInfo(0) = One_Data1((Loop1 * 20) + 7)
             mInfo(1) = One_Data1((Loop1 * 20) + 8)
             mInfo(2) = One_Data1((Loop1 * 20) + 9)
-            Player(Loop1 + 40).NameID1 = CShort(NameKey1)
-            Player(Loop1 + 40).NameID2 = CShort(NameKey2)
+            Player(Loop1 + 40).NameID1 = NameKey1
+            Player(Loop1 + 40).NameID2 = NameKey2
             ReDim Player(Loop1 + 40).PlayStatsSave(0)
             Sdata = System.Runtime.InteropServices.Marshal.SizeOf(Player(Loop1 + 40).Kdata)
             pBuf = System.Runtime.InteropServices.Marshal.AllocHGlobal(Sdata)
@@ -859,21 +857,17 @@ Module MakeData
             ' 600. Values go up to 99, so bParaData2 needs at least 99 * 50 bytes plus the struct
             ' size.
             System.Runtime.InteropServices.Marshal.Copy(bParaData2, (yInfo(0) * 50), pBuf, Sdata)
-            tmpData = System.Runtime.InteropServices.Marshal.PtrToStructure(pBuf, GetType(Player_K_Data))
-            Player(Loop1 + 40).Kdata = CType(tmpData, Player_K_Data)
+            Player(Loop1 + 40).Kdata = CType(System.Runtime.InteropServices.Marshal.PtrToStructure(pBuf, GetType(Player_K_Data)), Player_K_Data)
             System.Runtime.InteropServices.Marshal.FreeHGlobal(pBuf)
             Sdata = System.Runtime.InteropServices.Marshal.SizeOf(Player(Loop1 + 40).Pdata)
             pBuf = System.Runtime.InteropServices.Marshal.AllocHGlobal(Sdata)
             System.Runtime.InteropServices.Marshal.Copy(bParaData2, (yInfo(1) * 50), pBuf, Sdata)
-            tmpData = System.Runtime.InteropServices.Marshal.PtrToStructure(pBuf, GetType(Player_P_data))
-            Player(Loop1 + 40).Pdata = CType(tmpData, Player_P_data)
+            Player(Loop1 + 40).Pdata = CType(System.Runtime.InteropServices.Marshal.PtrToStructure(pBuf, GetType(Player_P_data)), Player_P_data)
             System.Runtime.InteropServices.Marshal.FreeHGlobal(pBuf)
             Sdata = System.Runtime.InteropServices.Marshal.SizeOf(Player(Loop1 + 40).Bdata)
             pBuf = System.Runtime.InteropServices.Marshal.AllocHGlobal(Sdata)
             System.Runtime.InteropServices.Marshal.Copy(bParaData2, (yInfo(2) * 50), pBuf, Sdata)
-            tmpData = System.Runtime.InteropServices.Marshal.PtrToStructure(pBuf, GetType(Player_B_data))
-
-            Player(Loop1 + 40).Bdata = CType(tmpData, Player_B_data)
+            Player(Loop1 + 40).Bdata = CType(System.Runtime.InteropServices.Marshal.PtrToStructure(pBuf, GetType(Player_B_data)), Player_B_data)
             System.Runtime.InteropServices.Marshal.FreeHGlobal(pBuf)
         Next
 
