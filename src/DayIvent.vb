@@ -15,41 +15,39 @@ Module DayIvent
             ' Runs on the 15th of every month for all 60 player slots. NameID1 = 0 marks an empty
             ' slot.
             If tmpDate.Day = 15 Then
-                Dim num1 As Integer
-                For num1 = 0 To 59
-                    If Player(num1).NameID1 <> 0 Then
+                Dim PlayerIdx As Integer
+                For PlayerIdx = 0 To 59
+                    If Player(PlayerIdx).NameID1 <> 0 Then
                         ' The array grows by one, and the slot that was last before growing is
                         ' filled. The newest record sits at UBound - 1 and the top slot stays
                         ' empty. PlayStatsSave must already be allocated, since UBound on Nothing
                         ' throws.
-                        ReDim Preserve Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) + 1)
+                        ReDim Preserve Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) + 1)
                         ' Values are scaled by 100. Example: souryoku 50 gives (8.5 - 1.5) * 100 =
                         ' 700, Stats2 (70 + 30) * 100 = 10000, Stats10 (5.5 + 1.5) * 100 = 700.
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats1 = (8.5 - Int(Player(num1).Bdata.souryoku) * 0.03) * 100
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats2 = (70 + Int(Player(num1).Bdata.souryoku) * 0.6) * 100
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats3 = (Int(Player(num1).Bdata.souryoku) * 0.9) * 100
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats4 = Int(Player(num1).Pdata.kyusitu)
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats5 = Int(Player(num1).Bdata.souryoku)
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats6 = (120 + Int(Player(num1).Pdata.kyusoku) * 0.4)
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats7 = (7000 + Int(Player(num1).Bdata.tyouda) * 90)
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats8 = (Int((Int(Player(num1).Bdata.kouda) + Int(Player(num1).Bdata.senkyu)) / 2))
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats9 = (Int((Int(Player(num1).Bdata.banto) + Int(Player(num1).Bdata.senkyu) + Int(Player(num1).Bdata.gida)) / 3))
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats10 = (5.5 + Int(Player(num1).Bdata.souryoku) * 0.03) * 100
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats1 = (8.5 - Int(Player(PlayerIdx).Bdata.souryoku) * 0.03) * 100
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats2 = (70 + Int(Player(PlayerIdx).Bdata.souryoku) * 0.6) * 100
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats3 = (Int(Player(PlayerIdx).Bdata.souryoku) * 0.9) * 100
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats4 = Int(Player(PlayerIdx).Pdata.kyusitu)
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats5 = Int(Player(PlayerIdx).Bdata.souryoku)
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats6 = (120 + Int(Player(PlayerIdx).Pdata.kyusoku) * 0.4)
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats7 = (7000 + Int(Player(PlayerIdx).Bdata.tyouda) * 90)
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats8 = (Int((Int(Player(PlayerIdx).Bdata.kouda) + Int(Player(PlayerIdx).Bdata.senkyu)) / 2))
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats9 = (Int((Int(Player(PlayerIdx).Bdata.banto) + Int(Player(PlayerIdx).Bdata.senkyu) + Int(Player(PlayerIdx).Bdata.gida)) / 3))
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats10 = (5.5 + Int(Player(PlayerIdx).Bdata.souryoku) * 0.03) * 100
                         ' The game's one Random: clock-seeded ones made in this loop would repeat
-                        ' one sequence for every player.
-                        Dim num2 As Random = generator
-                        ' Next(0, 10) returns 0 to 9, so each stat is multiplied by 1.000 to
-                        ' 1.009. Example: 700 becomes at most 706.3.
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats1 = Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats1 * (1 + (num2.Next(0, 10) / 1000))
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats2 = Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats2 * (1 + (num2.Next(0, 10) / 1000))
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats3 = Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats3 * (1 + (num2.Next(0, 10) / 1000))
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats4 = Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats4 * (1 + (num2.Next(0, 10) / 1000))
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats5 = Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats5 * (1 + (num2.Next(0, 10) / 1000))
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats6 = Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats6 * (1 + (num2.Next(0, 10) / 1000))
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats7 = Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats7 * (1 + (num2.Next(0, 10) / 1000))
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats8 = Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats8 * (1 + (num2.Next(0, 10) / 1000))
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats9 = Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats9 * (1 + (num2.Next(0, 10) / 1000))
-                        Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats10 = Player(num1).PlayStatsSave(UBound(Player(num1).PlayStatsSave) - 1).Stats10 * (1 + (num2.Next(0, 10) / 1000))
+                        ' one sequence for every player. Next(0, 10) returns 0 to 9, so each stat
+                        ' is multiplied by 1.000 to 1.009. Example: 700 becomes at most 706.3.
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats1 = Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats1 * (1 + (generator.Next(0, 10) / 1000))
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats2 = Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats2 * (1 + (generator.Next(0, 10) / 1000))
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats3 = Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats3 * (1 + (generator.Next(0, 10) / 1000))
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats4 = Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats4 * (1 + (generator.Next(0, 10) / 1000))
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats5 = Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats5 * (1 + (generator.Next(0, 10) / 1000))
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats6 = Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats6 * (1 + (generator.Next(0, 10) / 1000))
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats7 = Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats7 * (1 + (generator.Next(0, 10) / 1000))
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats8 = Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats8 * (1 + (generator.Next(0, 10) / 1000))
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats9 = Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats9 * (1 + (generator.Next(0, 10) / 1000))
+                        Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats10 = Player(PlayerIdx).PlayStatsSave(UBound(Player(PlayerIdx).PlayStatsSave) - 1).Stats10 * (1 + (generator.Next(0, 10) / 1000))
                     End If
                 Next
                 Call Main_Dsp()
@@ -65,13 +63,13 @@ Module DayIvent
             End If
             '25日にトーナメント表を作る
             If tmpDate.Day = 25 And tmpDate.Month = 6 Then
-                Dim num1 As Integer
+                Dim KnIdx As Integer
                 idx = 0
-                For num1 = 0 To UBound(KnData)
-                    If KnData(num1).KnData1 <> 0 Then
+                For KnIdx = 0 To UBound(KnData)
+                    If KnData(KnIdx).KnData1 <> 0 Then
                         ' Each active entry gets a 300-byte block at offset 300 * KnData1, so
                         ' KnData1 values must be distinct.
-                        GenerateArray(KnData(num1).KnData3).CopyTo(SummerGameMake, 300 * KnData(num1).KnData1)
+                        GenerateArray(KnData(KnIdx).KnData3).CopyTo(SummerGameMake, 300 * KnData(KnIdx).KnData1)
                         idx = idx + 1
                     End If
                 Next
@@ -86,61 +84,61 @@ Module DayIvent
             ' gives 729), so this block runs June 29 through July 29 and DayIdx counts 1 to 31.
             If Int(tmpDate.Month & tmpDate.Day.ToString("00")) > 628 And Int(tmpDate.Month & tmpDate.Day.ToString("00")) < 730 Then
                 DayIdx = DayIdx + 1
-                Dim num1 As Integer
+                Dim GroupID As Integer
                 ' Each day starts round 1 for five more tournaments; round r starts two days after
                 ' round r-1. Example: DayIdx 3 runs round 1 for 11-15 and round 2 for 1-5. Numbers
                 ' above 49 are skipped, so round 8 ends at DayIdx 24.
-                For num1 = DayIdx * 5 - 4 To DayIdx * 5
-                    If num1 <= 49 Then
-                        Call MakeTournament(1, num1)
+                For GroupID = DayIdx * 5 - 4 To DayIdx * 5
+                    If GroupID <= 49 Then
+                        Call MakeTournament(1, GroupID)
                     End If
                 Next
                 If DayIdx >= 3 Then
-                    For num1 = (DayIdx - 2) * 5 - 4 To (DayIdx - 2) * 5
-                        If num1 <= 49 Then
-                            Call MakeTournament(2, num1)
+                    For GroupID = (DayIdx - 2) * 5 - 4 To (DayIdx - 2) * 5
+                        If GroupID <= 49 Then
+                            Call MakeTournament(2, GroupID)
                         End If
                     Next
                 End If
                 If DayIdx >= 5 Then
-                    For num1 = (DayIdx - 4) * 5 - 4 To (DayIdx - 4) * 5
-                        If num1 <= 49 Then
-                            Call MakeTournament(3, num1)
+                    For GroupID = (DayIdx - 4) * 5 - 4 To (DayIdx - 4) * 5
+                        If GroupID <= 49 Then
+                            Call MakeTournament(3, GroupID)
                         End If
                     Next
                 End If
                 If DayIdx >= 7 Then
-                    For num1 = (DayIdx - 6) * 5 - 4 To (DayIdx - 6) * 5
-                        If num1 <= 49 Then
-                            Call MakeTournament(4, num1)
+                    For GroupID = (DayIdx - 6) * 5 - 4 To (DayIdx - 6) * 5
+                        If GroupID <= 49 Then
+                            Call MakeTournament(4, GroupID)
                         End If
                     Next
                 End If
                 If DayIdx >= 9 Then
-                    For num1 = (DayIdx - 8) * 5 - 4 To (DayIdx - 8) * 5
-                        If num1 <= 49 Then
-                            Call MakeTournament(5, num1)
+                    For GroupID = (DayIdx - 8) * 5 - 4 To (DayIdx - 8) * 5
+                        If GroupID <= 49 Then
+                            Call MakeTournament(5, GroupID)
                         End If
                     Next
                 End If
                 If DayIdx >= 11 Then
-                    For num1 = (DayIdx - 10) * 5 - 4 To (DayIdx - 10) * 5
-                        If num1 <= 49 Then
-                            Call MakeTournament(6, num1)
+                    For GroupID = (DayIdx - 10) * 5 - 4 To (DayIdx - 10) * 5
+                        If GroupID <= 49 Then
+                            Call MakeTournament(6, GroupID)
                         End If
                     Next
                 End If
                 If DayIdx >= 13 Then
-                    For num1 = (DayIdx - 12) * 5 - 4 To (DayIdx - 12) * 5
-                        If num1 <= 49 Then
-                            Call MakeTournament(7, num1)
+                    For GroupID = (DayIdx - 12) * 5 - 4 To (DayIdx - 12) * 5
+                        If GroupID <= 49 Then
+                            Call MakeTournament(7, GroupID)
                         End If
                     Next
                 End If
                 If DayIdx >= 15 Then
-                    For num1 = (DayIdx - 14) * 5 - 4 To (DayIdx - 14) * 5
-                        If num1 <= 49 Then
-                            Call MakeTournament(8, num1)
+                    For GroupID = (DayIdx - 14) * 5 - 4 To (DayIdx - 14) * 5
+                        If GroupID <= 49 Then
+                            Call MakeTournament(8, GroupID)
                         End If
                     Next
                 End If
