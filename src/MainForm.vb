@@ -396,14 +396,6 @@ Public Class MainForm
         Dim Add5 As Integer = 0
         Dim Add6 As Integer = 0
 
-        Dim p1 As Point
-        Dim p2 As Point
-        Dim p3 As Point
-        Dim p4 As Point
-        Dim p5 As Point
-        Dim p6 As Point
-        Dim p7 As Point
-
         ' Ring 0 is the outer hexagon. Each step moves every vertex about 5 to 6 pixels toward the
         ' centre (110, 110). From ring 8 on, Add1 shifts the vertices by one more pixel.
         For idx = 0 To 16
@@ -414,18 +406,18 @@ Public Class MainForm
                 Add1 = 0
             End If
 
-            Dim arrayOf = New Point(6) {p1, p2, p3, p4, p5, p6, p7}
+            Dim Ring(6) As Point
 
-            arrayOf(0) = New Point(110, 10 + (idx * 6) - Add1)
-            arrayOf(1) = New Point(196 - (idx * 5), 60 + (idx * 3) - Add1)
-            arrayOf(2) = New Point(196 - (idx * 5), 160 - (idx * 3) + Add1)
-            arrayOf(3) = New Point(110, 210 - (idx * 6) + Add1)
-            arrayOf(4) = New Point(23 + (idx * 5), 160 - (idx * 3) + Add1)
-            arrayOf(5) = New Point(23 + (idx * 5), 60 + (idx * 3) - Add1)
+            Ring(0) = New Point(110, 10 + (idx * 6) - Add1)
+            Ring(1) = New Point(196 - (idx * 5), 60 + (idx * 3) - Add1)
+            Ring(2) = New Point(196 - (idx * 5), 160 - (idx * 3) + Add1)
+            Ring(3) = New Point(110, 210 - (idx * 6) + Add1)
+            Ring(4) = New Point(23 + (idx * 5), 160 - (idx * 3) + Add1)
+            Ring(5) = New Point(23 + (idx * 5), 60 + (idx * 3) - Add1)
             ' Repeating the first vertex closes the hexagon, because DrawLines does not join the
             ' ends.
-            arrayOf(6) = New Point(110, 10 + (idx * 6) - Add1)
-            e.Graphics.DrawLines(Pens.LightGray, arrayOf)
+            Ring(6) = New Point(110, 10 + (idx * 6) - Add1)
+            e.Graphics.DrawLines(Pens.LightGray, Ring)
 
         Next idx
 
@@ -488,20 +480,20 @@ Public Class MainForm
 
         e.Graphics.FillEllipse(Brushes.Green, 107, 207 - (NowIdx6 * 6) + Add6, 6, 6)
 
-        Dim arrayOf1 = New Point(6) {p1, p2, p3, p4, p5, p6, p7}
+        Dim Chart(6) As Point
 
         ' Vertices run clockwise from the top: NowIdx5 top, NowIdx1 upper right, NowIdx2 lower
         ' right, NowIdx6 bottom, NowIdx4 lower left, NowIdx3 upper left. This order matches the
         ' labels drawn below.
-        arrayOf1(0) = New Point(110, 10 + (NowIdx5 * 6) - Add5)
-        arrayOf1(1) = New Point(196 - (NowIdx1 * 5), 60 + (NowIdx1 * 3) - Add1)
-        arrayOf1(2) = New Point(196 - (NowIdx2 * 5), 160 - (NowIdx2 * 3) + Add2)
-        arrayOf1(3) = New Point(110, 210 - (NowIdx6 * 6) + Add6)
-        arrayOf1(4) = New Point(23 + (NowIdx4 * 5), 160 - (NowIdx4 * 3) + Add4)
-        arrayOf1(5) = New Point(23 + (NowIdx3 * 5), 60 + (NowIdx3 * 3) - Add3)
-        arrayOf1(6) = New Point(110, 10 + (NowIdx5 * 6) - Add5)
+        Chart(0) = New Point(110, 10 + (NowIdx5 * 6) - Add5)
+        Chart(1) = New Point(196 - (NowIdx1 * 5), 60 + (NowIdx1 * 3) - Add1)
+        Chart(2) = New Point(196 - (NowIdx2 * 5), 160 - (NowIdx2 * 3) + Add2)
+        Chart(3) = New Point(110, 210 - (NowIdx6 * 6) + Add6)
+        Chart(4) = New Point(23 + (NowIdx4 * 5), 160 - (NowIdx4 * 3) + Add4)
+        Chart(5) = New Point(23 + (NowIdx3 * 5), 60 + (NowIdx3 * 3) - Add3)
+        Chart(6) = New Point(110, 10 + (NowIdx5 * 6) - Add5)
 
-        e.Graphics.DrawLines(Pens.Red, arrayOf1)
+        e.Graphics.DrawLines(Pens.Red, Chart)
 
         '文字出力
         e.Graphics.DrawString("信　頼", FontX, Brushes.Black, 75, 0)
@@ -536,7 +528,6 @@ Public Class MainForm
             Next
             bg1 = Panel3.CreateGraphics
             bg2 = Panel4.CreateGraphics
-            Dim mFont As New System.Drawing.Font("MS UI Gothic", 10)
             bg1.Clear(System.Drawing.Color.DarkGray)
             bg2.Clear(System.Drawing.Color.DarkGray)
             Me.Refresh()

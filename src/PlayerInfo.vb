@@ -155,12 +155,7 @@ Public Class PlayerInfo
     ''' </summary>
     Private Sub Panel3_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel3.Paint
         Dim p As Integer
-        Dim bl As Integer
-        Dim al As Integer
-        Dim bs As Integer
-        Dim ft As Integer
         Dim he As Integer
-        Dim last As Integer
         Dim StartP_D As Integer
         Dim StartP_T As Integer
         Dim StartP_Tf As Integer
@@ -203,24 +198,16 @@ Public Class PlayerInfo
             ' rule through StartP_*, so they stay on their ring.
             If p > 7 Then he = 1 Else he = 0
             Dim MyPoints(6) As Point
-            ft = 110
-            bl = 196
-            bl = 196
-            ft = 110
-            al = 23
-            al = 23
-            bs = 110
 
             ' The hexagon starts at the top corner and runs clockwise. Point 6 repeats point 0 so
             ' that DrawLines closes the shape.
-            MyPoints(0) = New Point(ft, 10 + (p * 6) - he)
-            MyPoints(1) = New Point(bl - (p * 5), 60 + (p * 3) - he)
-            MyPoints(2) = New Point(bl - (p * 5), 160 - (p * 3) + he)
-            MyPoints(3) = New Point(ft, 210 - (p * 6) + he)
-            MyPoints(4) = New Point(al + (p * 5), 160 - (p * 3) + he)
-            MyPoints(5) = New Point(al + (p * 5), 60 + (p * 3) - he)
-            MyPoints(6) = New Point(bs, 10 + (p * 6) - he)
-            last = MyPoints.Length
+            MyPoints(0) = New Point(110, 10 + (p * 6) - he)
+            MyPoints(1) = New Point(196 - (p * 5), 60 + (p * 3) - he)
+            MyPoints(2) = New Point(196 - (p * 5), 160 - (p * 3) + he)
+            MyPoints(3) = New Point(110, 210 - (p * 6) + he)
+            MyPoints(4) = New Point(23 + (p * 5), 160 - (p * 3) + he)
+            MyPoints(5) = New Point(23 + (p * 5), 60 + (p * 3) - he)
+            MyPoints(6) = New Point(110, 10 + (p * 6) - he)
 
             e.Graphics.DrawLines(Pens.LightGray, MyPoints)
         Next p
@@ -260,7 +247,6 @@ Public Class PlayerInfo
         MyPoints2(4) = New Point(23 + (P_au * 5), 160 - (P_au * 3) + StartP_Pa)
         MyPoints2(5) = New Point(23 + (T_fu * 5), 60 + (T_fu * 3) - StartP_Tf)
         MyPoints2(6) = New Point(110, 10 + (P_fu * 6) - StartP_Pf)
-        last = MyPoints2.Length
         e.Graphics.DrawLines(Pens.Red, MyPoints2)
         fnt.Dispose()
 

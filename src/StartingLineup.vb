@@ -179,21 +179,22 @@ Public Class StartingLineup
     ''' maps a stat to a ring from 0 (outer edge) to 16 (centre).
     ''' </summary>
     Private Sub Panel3_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel3.Paint
-        Dim X As Integer
-        Dim Y As Integer
-        Dim Z As Integer
-        Dim W As Integer
-        Dim dX As Integer
-        Dim ty As Integer
-        Dim ota As Integer
-        Dim bousatu As Integer
-        Dim sn As Integer
-        Dim mk As Integer
-        Dim ch As Integer
-        Dim soku As Integer
-        Dim gak As Integer
+        Dim StartP_Tf As Integer
+        Dim StartP_T As Integer
+        Dim StartP_D As Integer
+        Dim StartP_Pa As Integer
+        Dim last_player As Integer      ' 選択されている選手番号
+        Dim D_au As Integer             ' 投手力
+        Dim T_au As Integer             ' 守備力
+        Dim T_fu As Integer             ' 走力
+        Dim P_au As Integer             ' 肩
+        Dim P_fu As Integer             ' 打力
+        Dim K_au As Integer             ' 学力
+        Dim StartP_K As Integer
+        Dim StartP_Pf As Integer
         Dim tgb As System.Drawing.SolidBrush
-        Dim ir As Integer
+        Dim p As Integer
+        Dim he As Integer
         Dim kb As System.Drawing.SolidBrush
 
         If MaxPlayer = 0 Then
@@ -202,17 +203,17 @@ Public Class StartingLineup
 
         ' Indexes by grid row through ListP_Idx, because row numbers differ from Player indices
         ' once a filter is applied.
-        dX = ListP_Idx(DataGridView1.CurrentCell.RowIndex)
+        last_player = ListP_Idx(DataGridView1.CurrentCell.RowIndex)
 
         ' The average is divided by 6 and floored, then subtracted from 16. For example 70, 50 and
         ' 60 average 60, and 60 / 6 = 10, so the value is ring 6. Averages of 96 or more reach the
         ' outer ring, and anything higher lands beyond it.
-        ty = 16 - Int(Int(Int(Player(dX).Pdata.seikyu) + Int(Player(dX).Pdata.kyusitu) + Int(Player(dX).Pdata.sutamina)) / 3 / 6)
-        ota = 16 - Int(Int(Player(dX).Kdata.syubisensu) / 6)
-        bousatu = 16 - Int(Int(Int(Player(dX).Bdata.souryoku) + Int(Player(dX).Bdata.tourui)) / 2 / 6)
-        sn = 16 - Int(Int(Player(dX).Bdata.kata) / 6)
-        mk = 16 - Int(Int(Int(Player(dX).Bdata.senkyu) + Int(Player(dX).Bdata.kouda) + Int(Player(dX).Bdata.tyouda)) / 3 / 6)
-        ch = 12
+        D_au = 16 - Int(Int(Int(Player(last_player).Pdata.seikyu) + Int(Player(last_player).Pdata.kyusitu) + Int(Player(last_player).Pdata.sutamina)) / 3 / 6)
+        T_au = 16 - Int(Int(Player(last_player).Kdata.syubisensu) / 6)
+        T_fu = 16 - Int(Int(Int(Player(last_player).Bdata.souryoku) + Int(Player(last_player).Bdata.tourui)) / 2 / 6)
+        P_au = 16 - Int(Int(Player(last_player).Bdata.kata) / 6)
+        P_fu = 16 - Int(Int(Int(Player(last_player).Bdata.senkyu) + Int(Player(last_player).Bdata.kouda) + Int(Player(last_player).Bdata.tyouda)) / 3 / 6)
+        K_au = 12
         Dim fnt As System.Drawing.Font = New Font("MS UI Gothic", 10, FontStyle.Bold)
         e.Graphics.DrawString("打       力", fnt, Brushes.Black, 75, 0)
         e.Graphics.DrawString("投手力", fnt, Brushes.Black, 165, 35)
@@ -221,23 +222,23 @@ Public Class StartingLineup
         e.Graphics.DrawString("肩", fnt, Brushes.Black, 10, 175)
         e.Graphics.DrawString("学       力", fnt, Brushes.Black, 75, 207)
 
-        ' Ring ir sits ir*6 px in from the top and bottom vertices and ir*5 px in from the side
+        ' Ring p sits p*6 px in from the top and bottom vertices and p*5 px in from the side
         ' vertices. Rings past 7 are moved 1 px outward. The dots and polygons below apply the
         ' same offset so they land on the rings.
-        For ir = 0 To 16
-            If ir > 7 Then
-                Y = 1
+        For p = 0 To 16
+            If p > 7 Then
+                he = 1
             Else
-                Y = 0
+                he = 0
             End If
             Dim dp3(6) As System.Drawing.Point
-            dp3(0) = New Point(110, 10 + (ir * 6) - Y)
-            dp3(1) = New Point(196 - (ir * 5), 60 + (ir * 3) - Y)
-            dp3(2) = New Point(196 - (ir * 5), 160 - (ir * 3) + Y)
-            dp3(3) = New Point(110, 210 - (ir * 6) + Y)
-            dp3(4) = New Point(23 + (ir * 5), 160 - (ir * 3) + Y)
-            dp3(5) = New Point(23 + (ir * 5), 60 + (ir * 3) - Y)
-            dp3(6) = New Point(110, 10 + (ir * 6) - Y)
+            dp3(0) = New Point(110, 10 + (p * 6) - he)
+            dp3(1) = New Point(196 - (p * 5), 60 + (p * 3) - he)
+            dp3(2) = New Point(196 - (p * 5), 160 - (p * 3) + he)
+            dp3(3) = New Point(110, 210 - (p * 6) + he)
+            dp3(4) = New Point(23 + (p * 5), 160 - (p * 3) + he)
+            dp3(5) = New Point(23 + (p * 5), 60 + (p * 3) - he)
+            dp3(6) = New Point(110, 10 + (p * 6) - he)
 
             e.Graphics.DrawLines(Pens.LightGray, dp3)
         Next
@@ -252,36 +253,36 @@ Public Class StartingLineup
         e.Graphics.DrawPie(Pens.Black, 10, 10, 200, 200, 330, 60)
         e.Graphics.DrawPie(Pens.Black, 10, 10, 200, 200, 30, 60)
 
-        If ty > 7 Then Z = 1 Else Z = 0
+        If D_au > 7 Then StartP_D = 1 Else StartP_D = 0
         ' Each 6 px dot is placed 3 px up and left of its vertex so it is centred on the polygon
         ' corner.
-        e.Graphics.FillEllipse(Brushes.Red, 193 - (ty * 5), 57 + (ty * 3) - Z, 6, 6)
+        e.Graphics.FillEllipse(Brushes.Red, 193 - (D_au * 5), 57 + (D_au * 3) - StartP_D, 6, 6)
 
-        If ota > 7 Then Y = 1 Else Y = 0
-        e.Graphics.FillEllipse(Brushes.Blue, 193 - (ota * 5), 157 - (ota * 3) + Y, 6, 6)
+        If T_au > 7 Then StartP_T = 1 Else StartP_T = 0
+        e.Graphics.FillEllipse(Brushes.Blue, 193 - (T_au * 5), 157 - (T_au * 3) + StartP_T, 6, 6)
 
-        If bousatu > 7 Then X = 1 Else X = 0
-        e.Graphics.FillEllipse(Brushes.DarkGray, 20 + (bousatu * 5), 57 + (bousatu * 3) - X, 6, 6)
+        If T_fu > 7 Then StartP_Tf = 1 Else StartP_Tf = 0
+        e.Graphics.FillEllipse(Brushes.DarkGray, 20 + (T_fu * 5), 57 + (T_fu * 3) - StartP_Tf, 6, 6)
 
-        If sn > 7 Then W = 1 Else W = 0
-        e.Graphics.FillEllipse(Brushes.DarkGreen, 20 + (sn * 5), 157 - (sn * 3) + W, 6, 6)
+        If P_au > 7 Then StartP_Pa = 1 Else StartP_Pa = 0
+        e.Graphics.FillEllipse(Brushes.DarkGreen, 20 + (P_au * 5), 157 - (P_au * 3) + StartP_Pa, 6, 6)
 
-        If mk > 7 Then gak = 1 Else gak = 0
-        e.Graphics.FillEllipse(Brushes.DarkRed, 107, 7 + (mk * 6) - gak, 6, 6)
-        If ch > 7 Then soku = 1 Else soku = 0
-        e.Graphics.FillEllipse(Brushes.Green, 107, 207 - (ch * 6) + soku, 6, 6)
+        If P_fu > 7 Then StartP_Pf = 1 Else StartP_Pf = 0
+        e.Graphics.FillEllipse(Brushes.DarkRed, 107, 7 + (P_fu * 6) - StartP_Pf, 6, 6)
+        If K_au > 7 Then StartP_K = 1 Else StartP_K = 0
+        e.Graphics.FillEllipse(Brushes.Green, 107, 207 - (K_au * 6) + StartP_K, 6, 6)
 
         Dim dp4(6) As System.Drawing.Point
-        ' Vertices run clockwise from the top: batting (mk), pitching (ty), fielding (ota), the
-        ' fixed bottom axis (ch), shoulder (sn), running (bousatu). This matches the labels drawn
-        ' above.
-        dp4(0) = New Point(110, 10 + (mk * 6) - gak)
-        dp4(1) = New Point(196 - (ty * 5), 60 + (ty * 3) - Z)
-        dp4(2) = New Point(196 - (ota * 5), 160 - (ota * 3) + Y)
-        dp4(3) = New Point(110, 210 - (ch * 6) + soku)
-        dp4(4) = New Point(23 + (sn * 5), 160 - (sn * 3) + W)
-        dp4(5) = New Point(23 + (bousatu * 5), 60 + (bousatu * 3) - X)
-        dp4(6) = New Point(110, 10 + (mk * 6) - gak)
+        ' Vertices run clockwise from the top: batting (P_fu), pitching (D_au), fielding (T_au),
+        ' the fixed bottom axis (K_au), shoulder (P_au), running (T_fu). This matches the labels
+        ' drawn above.
+        dp4(0) = New Point(110, 10 + (P_fu * 6) - StartP_Pf)
+        dp4(1) = New Point(196 - (D_au * 5), 60 + (D_au * 3) - StartP_D)
+        dp4(2) = New Point(196 - (T_au * 5), 160 - (T_au * 3) + StartP_T)
+        dp4(3) = New Point(110, 210 - (K_au * 6) + StartP_K)
+        dp4(4) = New Point(23 + (P_au * 5), 160 - (P_au * 3) + StartP_Pa)
+        dp4(5) = New Point(23 + (T_fu * 5), 60 + (T_fu * 3) - StartP_Tf)
+        dp4(6) = New Point(110, 10 + (P_fu * 6) - StartP_Pf)
 
         e.Graphics.DrawLines(Pens.Red, dp4)
         tgb = New SolidBrush(Color.FromArgb(128, Color.Red))
@@ -289,48 +290,46 @@ Public Class StartingLineup
         tgb.Dispose()
         fnt.Dispose()
 
-        X = 0
+        last_player = 0
         ' With a String, "= Nothing" is also true for "". An empty slot therefore draws only the
         ' red polygon.
         If List2_Idx(DataGridView2.CurrentCell.RowIndex).name = Nothing Then
             Exit Sub
         End If
-        ' X holds the player index only until the bousatu offset below overwrites it, so all the
-        ' stat reads must come first.
-        X = List2_Idx(DataGridView2.CurrentCell.RowIndex).id
+        last_player = List2_Idx(DataGridView2.CurrentCell.RowIndex).id
 
-        ty = 16 - Int(Int(Int(Player(X).Pdata.seikyu) + Int(Player(X).Pdata.kyusitu) + Int(Player(X).Pdata.sutamina)) / 3 / 6)
-        ota = 16 - Int(Int(Player(X).Kdata.syubisensu) / 6)
-        bousatu = 16 - Int(Int(Int(Player(X).Bdata.souryoku) + Int(Player(X).Bdata.tourui)) / 2 / 6)
-        sn = 16 - Int(Int(Player(X).Bdata.kata) / 6)
-        mk = 16 - Int(Int(Int(Player(X).Bdata.senkyu) + Int(Player(X).Bdata.kouda) + Int(Player(X).Bdata.tyouda)) / 3 / 6)
-        ch = 12
+        D_au = 16 - Int(Int(Int(Player(last_player).Pdata.seikyu) + Int(Player(last_player).Pdata.kyusitu) + Int(Player(last_player).Pdata.sutamina)) / 3 / 6)
+        T_au = 16 - Int(Int(Player(last_player).Kdata.syubisensu) / 6)
+        T_fu = 16 - Int(Int(Int(Player(last_player).Bdata.souryoku) + Int(Player(last_player).Bdata.tourui)) / 2 / 6)
+        P_au = 16 - Int(Int(Player(last_player).Bdata.kata) / 6)
+        P_fu = 16 - Int(Int(Int(Player(last_player).Bdata.senkyu) + Int(Player(last_player).Bdata.kouda) + Int(Player(last_player).Bdata.tyouda)) / 3 / 6)
+        K_au = 12
 
-        If ty > 7 Then Z = 1 Else Z = 0
-        e.Graphics.FillEllipse(Brushes.Red, 193 - (ty * 5), 57 + (ty * 3) - Z, 6, 6)
+        If D_au > 7 Then StartP_D = 1 Else StartP_D = 0
+        e.Graphics.FillEllipse(Brushes.Red, 193 - (D_au * 5), 57 + (D_au * 3) - StartP_D, 6, 6)
 
-        If ota > 7 Then Y = 1 Else Y = 0
-        e.Graphics.FillEllipse(Brushes.Blue, 193 - (ota * 5), 157 - (ota * 3) + Y, 6, 6)
+        If T_au > 7 Then StartP_T = 1 Else StartP_T = 0
+        e.Graphics.FillEllipse(Brushes.Blue, 193 - (T_au * 5), 157 - (T_au * 3) + StartP_T, 6, 6)
 
-        If bousatu > 7 Then X = 1 Else X = 0
-        e.Graphics.FillEllipse(Brushes.DarkGray, 20 + (bousatu * 5), 57 + (bousatu * 3) - X, 6, 6)
+        If T_fu > 7 Then StartP_Tf = 1 Else StartP_Tf = 0
+        e.Graphics.FillEllipse(Brushes.DarkGray, 20 + (T_fu * 5), 57 + (T_fu * 3) - StartP_Tf, 6, 6)
 
-        If sn > 7 Then W = 1 Else W = 0
-        e.Graphics.FillEllipse(Brushes.DarkGreen, 20 + (sn * 5), 157 - (sn * 3) + W, 6, 6)
+        If P_au > 7 Then StartP_Pa = 1 Else StartP_Pa = 0
+        e.Graphics.FillEllipse(Brushes.DarkGreen, 20 + (P_au * 5), 157 - (P_au * 3) + StartP_Pa, 6, 6)
 
-        If mk > 7 Then gak = 1 Else gak = 0
-        e.Graphics.FillEllipse(Brushes.DarkRed, 107, 7 + (mk * 6) - gak, 6, 6)
-        If ch > 7 Then soku = 1 Else soku = 0
-        e.Graphics.FillEllipse(Brushes.Green, 107, 207 - (ch * 6) + soku, 6, 6)
+        If P_fu > 7 Then StartP_Pf = 1 Else StartP_Pf = 0
+        e.Graphics.FillEllipse(Brushes.DarkRed, 107, 7 + (P_fu * 6) - StartP_Pf, 6, 6)
+        If K_au > 7 Then StartP_K = 1 Else StartP_K = 0
+        e.Graphics.FillEllipse(Brushes.Green, 107, 207 - (K_au * 6) + StartP_K, 6, 6)
 
         Dim dp5(6) As System.Drawing.Point
-        dp5(0) = New Point(110, 10 + (mk * 6) - gak)
-        dp5(1) = New Point(196 - (ty * 5), 60 + (ty * 3) - Z)
-        dp5(2) = New Point(196 - (ota * 5), 160 - (ota * 3) + Y)
-        dp5(3) = New Point(110, 210 - (ch * 6) + soku)
-        dp5(4) = New Point(23 + (sn * 5), 160 - (sn * 3) + W)
-        dp5(5) = New Point(23 + (bousatu * 5), 60 + (bousatu * 3) - X)
-        dp5(6) = New Point(110, 10 + (mk * 6) - gak)
+        dp5(0) = New Point(110, 10 + (P_fu * 6) - StartP_Pf)
+        dp5(1) = New Point(196 - (D_au * 5), 60 + (D_au * 3) - StartP_D)
+        dp5(2) = New Point(196 - (T_au * 5), 160 - (T_au * 3) + StartP_T)
+        dp5(3) = New Point(110, 210 - (K_au * 6) + StartP_K)
+        dp5(4) = New Point(23 + (P_au * 5), 160 - (P_au * 3) + StartP_Pa)
+        dp5(5) = New Point(23 + (T_fu * 5), 60 + (T_fu * 3) - StartP_Tf)
+        dp5(6) = New Point(110, 10 + (P_fu * 6) - StartP_Pf)
 
         e.Graphics.DrawLines(Pens.Blue, dp5)
         kb = New SolidBrush(Color.FromArgb(128, Color.Blue))
@@ -397,9 +396,9 @@ Public Class StartingLineup
     ''' </summary>
     Private Sub StartingLineup_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
 
-        Dim milanian As New Font("MS UI Gothic", 16, FontStyle.Bold)
-        e.Graphics.DrawString("ス タ メ ン 設 定", milanian, Brushes.Blue, 13, 13)
-        e.Graphics.DrawString("ス タ メ ン 設 定", milanian, Brushes.White, 10, 10)
+        Dim mFont As New Font("MS UI Gothic", 16, FontStyle.Bold)
+        e.Graphics.DrawString("ス タ メ ン 設 定", mFont, Brushes.Blue, 13, 13)
+        e.Graphics.DrawString("ス タ メ ン 設 定", mFont, Brushes.White, 10, 10)
     End Sub
 
     ''' <summary>
@@ -461,7 +460,7 @@ Public Class StartingLineup
         Dim dX As Integer
         Dim dY As Integer
 
-        Dim milanian As New Font("MS UI Gothic", 10)
+        Dim mFont As New Font("MS UI Gothic", 10)
 
         For num = 0 To 8
             Select Case List2_Idx(num).Dif
@@ -495,42 +494,42 @@ Public Class StartingLineup
             End Select
 
 
-            e.Graphics.DrawString(List2_Idx(num).name, milanian, Brushes.Black, dX, dY)
+            e.Graphics.DrawString(List2_Idx(num).name, mFont, Brushes.Black, dX, dY)
 
         Next
 
     End Sub
 
     Private Sub Panel5_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel5.Paint
-        Dim milanian As New Font("MS UI Gothic", 8)
-        Dim milanian2 As New Font("MS UI Gothic", 9, FontStyle.Bold)
+        Dim mFont As New Font("MS UI Gothic", 8)
+        Dim mFont2 As New Font("MS UI Gothic", 9, FontStyle.Bold)
 
         If MaxPlayer = 0 Then
             Exit Sub
         End If
 
-        e.Graphics.DrawString(CStr(DataGridView1.Item(1, DataGridView1.CurrentCell.RowIndex).Value), milanian2, Brushes.Black, 2, 2)
-        e.Graphics.DrawString("打率：", milanian, Brushes.Black, 2, 20)
-        e.Graphics.DrawString("ＨＲ：", milanian, Brushes.Black, 2, 34)
-        e.Graphics.DrawString("打点：", milanian, Brushes.Black, 2, 48)
-        e.Graphics.DrawString("盗塁：", milanian, Brushes.Black, 2, 62)
-        e.Graphics.DrawString("失策：", milanian, Brushes.Black, 2, 76)
+        e.Graphics.DrawString(CStr(DataGridView1.Item(1, DataGridView1.CurrentCell.RowIndex).Value), mFont2, Brushes.Black, 2, 2)
+        e.Graphics.DrawString("打率：", mFont, Brushes.Black, 2, 20)
+        e.Graphics.DrawString("ＨＲ：", mFont, Brushes.Black, 2, 34)
+        e.Graphics.DrawString("打点：", mFont, Brushes.Black, 2, 48)
+        e.Graphics.DrawString("盗塁：", mFont, Brushes.Black, 2, 62)
+        e.Graphics.DrawString("失策：", mFont, Brushes.Black, 2, 76)
     End Sub
 
     Private Sub Panel6_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel6.Paint
-        Dim milanian As New Font("MS UI Gothic", 8)
-        Dim milanian2 As New Font("MS UI Gothic", 9, FontStyle.Bold)
+        Dim mFont As New Font("MS UI Gothic", 8)
+        Dim mFont2 As New Font("MS UI Gothic", 9, FontStyle.Bold)
 
         If MaxPlayer = 0 Then
             Exit Sub
         End If
 
-        e.Graphics.DrawString(List2_Idx(DataGridView2.CurrentCell.RowIndex).name, milanian2, Brushes.Black, 2, 2)
-        e.Graphics.DrawString("打率：", milanian, Brushes.Black, 2, 20)
-        e.Graphics.DrawString("ＨＲ：", milanian, Brushes.Black, 2, 34)
-        e.Graphics.DrawString("打点：", milanian, Brushes.Black, 2, 48)
-        e.Graphics.DrawString("盗塁：", milanian, Brushes.Black, 2, 62)
-        e.Graphics.DrawString("失策：", milanian, Brushes.Black, 2, 76)
+        e.Graphics.DrawString(List2_Idx(DataGridView2.CurrentCell.RowIndex).name, mFont2, Brushes.Black, 2, 2)
+        e.Graphics.DrawString("打率：", mFont, Brushes.Black, 2, 20)
+        e.Graphics.DrawString("ＨＲ：", mFont, Brushes.Black, 2, 34)
+        e.Graphics.DrawString("打点：", mFont, Brushes.Black, 2, 48)
+        e.Graphics.DrawString("盗塁：", mFont, Brushes.Black, 2, 62)
+        e.Graphics.DrawString("失策：", mFont, Brushes.Black, 2, 76)
     End Sub
 
     ''' <summary>
@@ -551,7 +550,6 @@ Public Class StartingLineup
                 tmpIdxPos = DataGridView2.CurrentCell.RowIndex
             Else
                 List2_Idx(tmpIdxPos).Dif = List2_Idx(DataGridView2.CurrentCell.RowIndex).Dif
-                Dim xw As Integer = List2_Idx(DataGridView2.CurrentCell.RowIndex).Dif
                 List2_Idx(DataGridView2.CurrentCell.RowIndex).Dif = tmpIdx
                 tmpIdx = List2_Idx(DataGridView2.CurrentCell.RowIndex).Dif
                 tmpIdxPos = DataGridView2.CurrentCell.RowIndex
