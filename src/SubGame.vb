@@ -1637,8 +1637,7 @@ Public Class SubGame
         ' Scales sec by 40 ms, so 30 gives 1200 ms and 50 gives 2000 ms. The flag is raised before
         ' the sleep so that Timer1 repaints during the pause. The calling thread is blocked for
         ' that time.
-        Dim aa As Integer = 40
         SubGame_UPFlag = 1
-        Threading.Thread.Sleep(aa * sec)
+        Threading.Thread.Sleep(40 * sec)
     End Sub
 End Class

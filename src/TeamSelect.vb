@@ -41,7 +41,7 @@ Public Class TeamSelect
                 ScData(UBound(ScData)).ScData1 = CInt(SysPara1)
                 ScData(UBound(ScData)).ScData2 = KnData(tno).KnData3
                 ScData(UBound(ScData)).ScName = TB1.Text
-                UserTeamID = CInt(KnData(tno).KnData3) - 1
+                UserTeamID = KnData(tno).KnData3 - 1
                 Exit For
             End If
         Next tno
@@ -162,52 +162,50 @@ Public Class TeamSelect
     Private Sub PB_Dsp_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PB_Dsp.Paint
         Try
 
-            Dim rgnL As Font = New Font("MS UI Gothic", 14, FontStyle.Bold)
-            Dim rgnM As Font = New Font("MS UI Gothic", 14)
-            Dim rgnS As Font = New Font("MS UI Gothic", 10, FontStyle.Bold)
+            Dim fntL As Font = New Font("MS UI Gothic", 14, FontStyle.Bold)
+            Dim fntM As Font = New Font("MS UI Gothic", 14)
+            Dim fntS As Font = New Font("MS UI Gothic", 10, FontStyle.Bold)
 
 
             If TV.SelectedNode Is Nothing Then
-                e.Graphics.DrawString("地域を選択してください。", rgnL, Brushes.White, 20, 20)
+                e.Graphics.DrawString("地域を選択してください。", fntL, Brushes.White, 20, 20)
                 StartFlag = 1
-                rgnL.Dispose()
-                rgnM.Dispose()
-                rgnS.Dispose()
+                fntL.Dispose()
+                fntM.Dispose()
+                fntS.Dispose()
                 Exit Sub
             End If
 
             TmpTiku = TV.SelectedNode.Text
             'タイトル
-            e.Graphics.DrawString(TV.SelectedNode.Text, rgnL, Brushes.White, 20, 20)
+            e.Graphics.DrawString(TV.SelectedNode.Text, fntL, Brushes.White, 20, 20)
 
             If TV.SelectedNode.Level >= 2 Then
                 PB_G.Visible = True
 
-                e.Graphics.DrawString("部員数", rgnM, Brushes.White, 250, 50)
-                e.Graphics.DrawString("     50名", rgnM, Brushes.White, 250, 70)
-                e.Graphics.DrawString("監督", rgnM, Brushes.White, 250, 120)
-                e.Graphics.DrawString("    名無しの権兵衛", rgnM, Brushes.White, 250, 140)
+                e.Graphics.DrawString("部員数", fntM, Brushes.White, 250, 50)
+                e.Graphics.DrawString("     50名", fntM, Brushes.White, 250, 70)
+                e.Graphics.DrawString("監督", fntM, Brushes.White, 250, 120)
+                e.Graphics.DrawString("    名無しの権兵衛", fntM, Brushes.White, 250, 140)
 
-                e.Graphics.DrawString("無名高校。", rgnM, Brushes.White, 20, 280)
-                e.Graphics.DrawString("投打にこれといった特徴なし。", rgnM, Brushes.White, 20, 300)
-                e.Graphics.DrawString("走力守備力にこれといった特徴なし。", rgnM, Brushes.White, 20, 320)
-                e.Graphics.DrawString("選手層はかなり薄い。", rgnM, Brushes.White, 20, 340)
+                e.Graphics.DrawString("無名高校。", fntM, Brushes.White, 20, 280)
+                e.Graphics.DrawString("投打にこれといった特徴なし。", fntM, Brushes.White, 20, 300)
+                e.Graphics.DrawString("走力守備力にこれといった特徴なし。", fntM, Brushes.White, 20, 320)
+                e.Graphics.DrawString("選手層はかなり薄い。", fntM, Brushes.White, 20, 340)
             ElseIf TV.SelectedNode.Level = 1 Then
                 Dim n As Integer
-                Dim kn As Integer
                 Dim kid As Integer
                 Dim k As Integer
                 Dim no As Integer
                 ' Slots 1 to 6 hold up to six of the district's schools in ScData order. Slot 0 is
                 ' never used.
                 Dim Wtiku(6) As String
-                Dim sobj As System.Drawing.Pen
+                Dim FramePen As System.Drawing.Pen
                 PB_G.Visible = False
 
                 '地区選択
                 For k = 0 To UBound(KnData)
                     If InStr(KnData(k).KnName.Trim, TmpTiku) <> 0 Then
-                        kn = KnData(k).KnData1
                         kid = KnData(k).KnData1
                         Exit For
                     End If
@@ -224,28 +222,28 @@ Public Class TeamSelect
                     End If
                 Next no
 
-                sobj = New Pen(Drawing.Color.White, 3)
-                sobj.LineJoin = Drawing2D.LineJoin.Bevel
-                e.Graphics.DrawRectangle(sobj, New Rectangle(20, 150, 330, 200))
-                sobj.Dispose()
+                FramePen = New Pen(Drawing.Color.White, 3)
+                FramePen.LineJoin = Drawing2D.LineJoin.Bevel
+                e.Graphics.DrawRectangle(FramePen, New Rectangle(20, 150, 330, 200))
+                FramePen.Dispose()
                 e.Graphics.FillRectangle(Brushes.White, 30, 140, 80, 20)
-                e.Graphics.DrawString("注目高校", rgnS, Brushes.Red, 40, 143)
+                e.Graphics.DrawString("注目高校", fntS, Brushes.Red, 40, 143)
 
-                e.Graphics.DrawString(Wtiku(1), rgnM, Brushes.White, 40, 180)
-                e.Graphics.DrawString(Wtiku(2), rgnM, Brushes.White, 40, 230)
-                e.Graphics.DrawString(Wtiku(3), rgnM, Brushes.White, 40, 280)
-                e.Graphics.DrawString(Wtiku(4), rgnM, Brushes.White, 200, 180)
-                e.Graphics.DrawString(Wtiku(5), rgnM, Brushes.White, 200, 230)
-                e.Graphics.DrawString(Wtiku(6), rgnM, Brushes.White, 200, 280)
+                e.Graphics.DrawString(Wtiku(1), fntM, Brushes.White, 40, 180)
+                e.Graphics.DrawString(Wtiku(2), fntM, Brushes.White, 40, 230)
+                e.Graphics.DrawString(Wtiku(3), fntM, Brushes.White, 40, 280)
+                e.Graphics.DrawString(Wtiku(4), fntM, Brushes.White, 200, 180)
+                e.Graphics.DrawString(Wtiku(5), fntM, Brushes.White, 200, 230)
+                e.Graphics.DrawString(Wtiku(6), fntM, Brushes.White, 200, 280)
 
-                e.Graphics.DrawString("参加校数： " & KnData(k).KnData3 & "校", rgnM, Brushes.White, 200, 20)
-                e.Graphics.DrawString("地区大会出場　難度：     A", rgnM, Brushes.White, 30, 70)
-                e.Graphics.DrawString("全国大会出場　難度：     C", rgnM, Brushes.White, 30, 100)
+                e.Graphics.DrawString("参加校数： " & KnData(k).KnData3 & "校", fntM, Brushes.White, 200, 20)
+                e.Graphics.DrawString("地区大会出場　難度：     A", fntM, Brushes.White, 30, 70)
+                e.Graphics.DrawString("全国大会出場　難度：     C", fntM, Brushes.White, 30, 100)
                 StartFlag = 0
             End If
-            rgnL.Dispose()
-            rgnM.Dispose()
-            rgnS.Dispose()
+            fntL.Dispose()
+            fntM.Dispose()
+            fntS.Dispose()
 
         Catch ex As Exception
             Call FrmShow.err_log("21")
@@ -257,14 +255,14 @@ Public Class TeamSelect
     End Sub
 
     Private Sub PB_G_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PB_G.Paint
-        Dim rgnS As Font = New Font("MS UI Gothic", 10, FontStyle.Bold)
+        Dim fntS As Font = New Font("MS UI Gothic", 10, FontStyle.Bold)
 
-        e.Graphics.DrawString("打力", rgnS, Brushes.Black, 120, 0)
-        e.Graphics.DrawString("投手力", rgnS, Brushes.Black, 175, 35)
-        e.Graphics.DrawString("守備力", rgnS, Brushes.Black, 175, 175)
-        e.Graphics.DrawString("走力", rgnS, Brushes.Black, 0, 35)
-        e.Graphics.DrawString("肩", rgnS, Brushes.Black, 0, 175)
-        e.Graphics.DrawString("学力", rgnS, Brushes.Black, 65, 200)
+        e.Graphics.DrawString("打力", fntS, Brushes.Black, 120, 0)
+        e.Graphics.DrawString("投手力", fntS, Brushes.Black, 175, 35)
+        e.Graphics.DrawString("守備力", fntS, Brushes.Black, 175, 175)
+        e.Graphics.DrawString("走力", fntS, Brushes.Black, 0, 35)
+        e.Graphics.DrawString("肩", fntS, Brushes.Black, 0, 175)
+        e.Graphics.DrawString("学力", fntS, Brushes.Black, 65, 200)
 
         ' Each of the six dot loops marks one axis vertex on every ring. Red marks the upper-right
         ' axis labelled 投手力.
@@ -357,6 +355,6 @@ Public Class TeamSelect
 
 
         Next
-        rgnS.Dispose()
+        fntS.Dispose()
     End Sub
 End Class

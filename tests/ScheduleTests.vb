@@ -1,5 +1,5 @@
 ''' <summary>
-''' The jobs the schedule screen offers, each clicked through as the user does it.
+''' What the schedule screen offers, each clicked through as the user does it.
 ''' </summary>
 Public Class ScheduleTests
 
