@@ -75,8 +75,11 @@ Public Class TournamentDsp
             Array.Copy(SummerGameMake, 300 * KnData(CB.SelectedIndex).KnData1, Tournamentidx, 0, UBound(Tournamentidx))
 
 
-            ' 13 pixels per school, so 40 schools give a 520-pixel-high picture.
-            PB_Dsp.Size = New Size(700, y * 13)
+            ' 13 pixels per school and 100 for the title above the first row, so 40 schools give
+            ' a 620-pixel-high picture. The longer of the two columns of 20-pixel rows holds at
+            ' most two schools more than half, so its last box still fits: 22 schools give 386
+            ' pixels for a lowest box that ends at 296.
+            PB_Dsp.Size = New Size(700, 100 + y * 13)
             Me.AutoScrollMinSize = New Size(0, 100)
 
             ' Forces PB_Dsp_Paint to run with the new SetData, SetData2 and arrays.
@@ -154,8 +157,8 @@ Public Class TournamentDsp
                     End If
                 Next
 
-                ' Same 13-pixel-per-school height rule as Button1_Click.
-                PB_Dsp.Size = New Size(700, y * 13)
+                ' Same height rule as Button1_Click: 100 pixels and 13 per school.
+                PB_Dsp.Size = New Size(700, 100 + y * 13)
                 Me.AutoScrollMinSize = New Size(0, 100)
 
                 TnBtn.Visible = False

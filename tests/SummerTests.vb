@@ -26,6 +26,14 @@ Public Class SummerTests
         f.Button1.PerformClick()
         Assert.Equal(KnData(0).KnData3, ToScData.Length)
         Assert.True(ToScData.All(Function(sc) sc.ScData1 = KnData(0).KnData1))
+        ' A small district's picture reaches below the lowest school box that its bracket draws.
+        f.CB.SelectedIndex = Array.FindIndex(KnData, Function(kn) kn.KnName.Trim = "山口")
+        f.Button1.PerformClick()
+        Using bmp As New Bitmap(700, 2000), g As Graphics = Graphics.FromImage(bmp)
+            GetType(TournamentDsp).GetMethod("PB_Dsp_Paint", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {f.PB_Dsp, New PaintEventArgs(g, New Rectangle(0, 0, 700, 2000))})
+            Dim lowest As Integer = Enumerable.Range(0, 2000).Last(Function(py) bmp.GetPixel(41, py).ToArgb() = Color.White.ToArgb() Or bmp.GetPixel(481, py).ToArgb() = Color.White.ToArgb())
+            Assert.True(f.PB_Dsp.Height > lowest, lowest & " " & f.PB_Dsp.Height)
+        End Using
         AssertBackToSchedule(f, f.Button2)
     End Sub
 
